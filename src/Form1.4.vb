@@ -1,0 +1,361 @@
+Imports MySql.Data.MySqlClient
+Imports System.Xml
+Imports System.Xml.Linq
+Imports System.Text
+Imports System.Math
+Imports System.IO
+Imports System.Threading
+Imports AHS_Tec
+Imports nUpdate.Updating
+Imports nUpdate.ProvideTAP
+Imports System.Net.Mail
+Partial Public Class Form1
+    Inherits MetroSuite.MetroForm
+
+
+
+
+    Public Sub Update()
+        Dim UpdateManager = New UpdateManager(New Uri("http://updates.example/BatterieMonitor/Update/updates.json"), "<RSAKeyValue><Modulus>n2IpsUc1ZAMldRwel9gsxN84G+k2gUcyS7qmH4a/lsbLu0n7v4nlguHx6YBuaM9IAoeBTlTY1gsdpXfEUKn4BXxtJrPBP9mLsfxAxdV9TeTMms8N88xZQWtaYkYFDiO8R2AxfAKrqDVZAhCHXn09eQNnqqx3K45iryDI00+flEWFO/46Axu/sDqhnjHKYEC2AqwntgQs/M7bAl/+MXisd9XEaQ/kJQrlnjR8UYFo03vkdZJDqO1utpQSCUtXVe6aT0PO1dRjjkM/z6OUXcqdaNDniYMaRedqTRw9V3SC/EfpI3XjypIziJ5SagYZ+gPvmQV/6aHqo73Hr+9OWt0tRo+NTlyEpljG+pbOaV0EoThQNqne4uiXIYqlzCObhkAbNZcMakVPa/sIjpU4MPmoDsk6vxU3h3IIoSUkYCzenOc8cMxI8zmk2dggh+v++AY3LN2aUkvRAV4JZvscXD+lgmfcQkb8l4HwzNGARNpAdR5qyOqjTUmmKKK6EH5xJ6Tfn0hTqxp+536sNzo5ncoOY2h7xqwxv8v7ls/YqcIT1HQtiFUsX79uXi66cuwxLO1B52ph00jzbq7pB9gFNJ5jWhNlaVQhpKaeKfZhevKuDp4nBq+J9LnqN0q8/OTQCYmoLrl4JztY6bz3gZ7v5VFLYG3LDyLoNAvDMJe+4NJm4qV/1jhdtFq33oQKovYQLDADK/VtsBKttyhZBaBSF3l3jrbPWbDXCs+hPbvoi6ncUE+Z70Rfn2FKv5qPIZy1tsHK6ySIOvqceBd68bsowZrfRFANynTUWGuj6U2Q8pZaU0WCD8uhjnVQt8ZJle6kGsSiokcrCjV2nDncZw3PDokItqKB2EBLZUZjCZvqOt0smis950pDd7UUzkZBbpzOhK9COv2fd7BjEFAC2A8Tyx/UzynZvytbTnkP2Vn84ZIKBoIDSb6tHpgM+sSrYOEoabYjW3VpsNMVOmoJsz7Mj9k/aaG/rWkzBblNttXzonHyNId/0lYAkFDUn34djFmavaGpSnPe2zo6hDDgEKtCoXHitF6YDa59IyM8PAbEgnUCnNJnusneAA9yzJVfDA5CUG6TOdvjuwcaCX8QAX4FpO8PPMMKq+8z1htGbv2ZoExh9WwmN1/aHlCM6AbppjcEe7zbCb0Vsqrgex4eLpDi3AlOKqq0Dh7BP2+FFINT++JcCtVEQlacDOVv1+B85aHp4+RSZuDKuiXqIdhMchJseOTOK3cfAJkeDTxK/YsQsv3LsDokESknxVASltauq5aaJQpvimOL+f2v2oq+2/tL8aXpVdYvlDpw8mSMDz+qUQ17CCGHFaJfPUSolprlIE79W3/LeJr/98hLR9lBIClbJgRJhQ==</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>",
+                                                           New System.Globalization.CultureInfo("de-DE"))
+
+
+        ' SynchronizationContext.Current is the form's context only when this runs on the UI
+        ' thread. On other threads it can be Nothing.
+        Dim UpdateManagerForm = New UpdaterUI(UpdateManager, SynchronizationContext.Current)
+        UpdateManagerForm.ShowUserInterface()
+
+    End Sub
+
+    Public Sub Fehlermeldung(ErrString As String, dev As Integer)
+
+        ' Err.Number follows the exception last caught by a VB Catch, so this has to be called
+        ' from inside the Catch block. ErrString only shows up in the Case Else text, and dev only
+        ' in case 9999.
+        Select Case Err.Number
+            Case 5 'Char in INT
+                Write_Log(Err.Number, "Fehler! Es liegen zu einem Sensor keine Daten mehr vor." & vbNewLine & vbNewLine & "Bitte wenden Sie sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Eventlog.log")
+                MessageBox.Show("Fehler! Es liegen zu einem Sensor keine Daten mehr vor." & vbNewLine & vbNewLine & "Bitte wenden Sie sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Sensordaten fehlen !", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ' This is set before Application.Exit, so it is already True while the forms
+                ' close.
+                DoExit = True
+                Application.Exit()
+            Case 91 'Massenmeldung
+                Write_Log(Err.Number.ToString, "Fehler beim Datenabruf! Die Hinterlegte Seriennummer ist nicht korrekt/existiert nicht oder es liegen keine Daten vor." & vbNewLine & vbNewLine & "Bitte prüfen Sie die eingegebene Seriennummer oder wenden sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Eventlog.log")
+                MessageBox.Show("Fehler beim Datenabruf! Die Hinterlegte Seriennummer ist nicht korrekt/existiert nicht oder es liegen keine Daten vor." & vbNewLine & vbNewLine & "Bitte prüfen Sie die eingegebene Seriennummer oder wenden sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Fehler beim Datenabruf!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lblAbruf1.BackColor = System.Drawing.Color.Red
+                lblAbruf2.BackColor = System.Drawing.Color.Red
+                lblAbruf1.Text = "FEHLER"
+                lblAbruf2.Text = "FEHLER"
+                ' After Stop, TimerDatenabruf raises no further Tick events until something starts
+                ' it again.
+                TimerDatenabruf.Stop()
+            Case 9999
+                Write_Log(Err.Number, "Fehler beim Datenabruf! Die Hinterlegte Seriennummer bei Sensor " & dev & " ist nicht korrekt/existiert nicht." & vbNewLine & vbNewLine & "Bitte prüfen Sie die eingegebene Seriennummer oder wenden sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Eventlog.log")
+                MessageBox.Show("Fehler beim Datenabruf! Die Hinterlegte Seriennummer bei Sensor " & dev & " ist nicht korrekt/existiert nicht." & vbNewLine & vbNewLine & "Bitte prüfen Sie die eingegebene Seriennummer oder wenden sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Fehler beim Datenabruf!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lblAbruf1.BackColor = System.Drawing.Color.Red
+                lblAbruf2.BackColor = System.Drawing.Color.Red
+                lblAbruf1.Text = "FEHLER"
+                lblAbruf2.Text = "FEHLER"
+                TimerDatenabruf.Stop()
+            Case Else 'alles Andere!
+                Write_Log("unknow", "Fehler! Es liegt ein unbekannter Fehler vor. " & vbNewLine & vbNewLine & "Bitte wenden Sie sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number & vbNewLine & "Message :" & ErrString, "Eventlog.log")
+                MessageBox.Show("Fehler! Es liegt ein unbekannter Fehler vor. " & vbNewLine & vbNewLine & "Bitte wenden Sie sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number & vbNewLine & "Message :" & ErrString, "unbekannter Fehler!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lblAbruf1.BackColor = System.Drawing.Color.Red
+                lblAbruf2.BackColor = System.Drawing.Color.Red
+                lblAbruf1.Text = "FEHLER"
+                lblAbruf2.Text = "FEHLER"
+                TimerDatenabruf.Stop()
+        End Select
+    End Sub
+
+    Public Sub Write_Log(ByVal ID As String, ByVal Message As String, Optional ByVal LogFileName As String = "")
+
+        ' Whatever name the caller passes, the log always goes to EventLog.log next to the
+        ' executable.
+        LogFileName = Application.StartupPath & "\EventLog.log"
+
+
+        Try
+            ' Create a new log file if one does NOT exist. If the file exists - Append to the previous line
+            Dim LogDatei As StreamWriter = File.AppendText(LogFileName)
+
+            ' Each WriteLine that ends in vbNewLine leaves an extra blank line in the file.
+            LogDatei.WriteLine("###########################################" & vbNewLine)
+            LogDatei.WriteLine("ErrID:" & ID & vbNewLine)
+            LogDatei.WriteLine(Now)
+            LogDatei.WriteLine(Message & vbNewLine)
+            LogDatei.WriteLine("###########################################" & vbNewLine)
+
+
+            LogDatei.Close()
+        Catch ex As Exception
+
+        Finally
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Battery n receives the Ch n alias, so the control numbers and the field numbers must stay
+    ''' aligned.
+    ''' </summary>
+    Public Sub BezeichnungZuweisen()
+        Battery1.Bezeichnung = Ch1Alias
+        Battery2.Bezeichnung = Ch2Alias
+        Battery3.Bezeichnung = Ch3Alias
+        Battery4.Bezeichnung = Ch4Alias
+        Battery5.Bezeichnung = Ch5Alias
+        Battery6.Bezeichnung = Ch6Alias
+        Battery7.Bezeichnung = Ch7Alias
+        Battery8.Bezeichnung = Ch8Alias
+        Battery9.Bezeichnung = Ch9Alias
+        Battery10.Bezeichnung = Ch10Alias
+        Battery11.Bezeichnung = Ch11Alias
+        Battery12.Bezeichnung = Ch12Alias
+        Battery13.Bezeichnung = Ch13Alias
+        Battery14.Bezeichnung = Ch14Alias
+        Battery15.Bezeichnung = Ch15Alias
+        Battery16.Bezeichnung = Ch16Alias
+        Battery17.Bezeichnung = Ch17Alias
+        Battery18.Bezeichnung = Ch18Alias
+        Battery19.Bezeichnung = Ch19Alias
+        Battery20.Bezeichnung = Ch20Alias
+
+    End Sub
+
+    ''' <summary>
+    ''' Entries are only appended, never cleared. On the first call Ch n lands at index n - 1, and a
+    ''' second call doubles the list. The alias and limit lists behave the same way.
+    ''' </summary>
+    Public Sub SerialArrayFüllen()
+        SerialArray.Add(Ch1Ser)
+        SerialArray.Add(Ch2Ser)
+        SerialArray.Add(Ch3Ser)
+        SerialArray.Add(Ch4Ser)
+        SerialArray.Add(Ch5Ser)
+        SerialArray.Add(Ch6Ser)
+        SerialArray.Add(Ch7Ser)
+        SerialArray.Add(Ch8Ser)
+        SerialArray.Add(Ch9Ser)
+        SerialArray.Add(Ch10Ser)
+        SerialArray.Add(Ch11Ser)
+        SerialArray.Add(Ch12Ser)
+        SerialArray.Add(Ch13Ser)
+        SerialArray.Add(Ch14Ser)
+        SerialArray.Add(Ch15Ser)
+        SerialArray.Add(Ch16Ser)
+        SerialArray.Add(Ch17Ser)
+        SerialArray.Add(Ch18Ser)
+        SerialArray.Add(Ch19Ser)
+        SerialArray.Add(Ch20Ser)
+
+    End Sub
+
+    Public Sub AliasArrayFüllen()
+        AliasArray.Add(Ch1Alias)
+        AliasArray.Add(Ch2Alias)
+        AliasArray.Add(Ch3Alias)
+        AliasArray.Add(Ch4Alias)
+        AliasArray.Add(Ch5Alias)
+        AliasArray.Add(Ch6Alias)
+        AliasArray.Add(Ch7Alias)
+        AliasArray.Add(Ch8Alias)
+        AliasArray.Add(Ch9Alias)
+        AliasArray.Add(Ch10Alias)
+        AliasArray.Add(Ch11Alias)
+        AliasArray.Add(Ch12Alias)
+        AliasArray.Add(Ch13Alias)
+        AliasArray.Add(Ch14Alias)
+        AliasArray.Add(Ch15Alias)
+        AliasArray.Add(Ch16Alias)
+        AliasArray.Add(Ch17Alias)
+        AliasArray.Add(Ch18Alias)
+        AliasArray.Add(Ch19Alias)
+        AliasArray.Add(Ch20Alias)
+
+
+    End Sub
+
+    Public Sub GrenzWertArrayFüllen()
+        GrenzWertArray.Add(Ch1Grenzwert)
+        GrenzWertArray.Add(Ch2Grenzwert)
+        GrenzWertArray.Add(Ch3Grenzwert)
+        GrenzWertArray.Add(Ch4Grenzwert)
+        GrenzWertArray.Add(Ch5Grenzwert)
+        GrenzWertArray.Add(Ch6Grenzwert)
+        GrenzWertArray.Add(Ch7Grenzwert)
+        GrenzWertArray.Add(Ch8Grenzwert)
+        GrenzWertArray.Add(Ch9Grenzwert)
+        GrenzWertArray.Add(Ch10Grenzwert)
+        GrenzWertArray.Add(Ch11Grenzwert)
+        GrenzWertArray.Add(Ch12Grenzwert)
+        GrenzWertArray.Add(Ch13Grenzwert)
+        GrenzWertArray.Add(Ch14Grenzwert)
+        GrenzWertArray.Add(Ch15Grenzwert)
+        GrenzWertArray.Add(Ch16Grenzwert)
+        GrenzWertArray.Add(Ch17Grenzwert)
+        GrenzWertArray.Add(Ch18Grenzwert)
+        GrenzWertArray.Add(Ch19Grenzwert)
+        GrenzWertArray.Add(Ch20Grenzwert)
+    End Sub
+
+    ''' <summary>
+    ''' The XML axis .Value yields Nothing when an element is missing, so any setting here may be
+    ''' Nothing. Serials, aliases and limits are not read here.
+    ''' </summary>
+    Public Sub Werte()
+        MailUser = XMLSet.<doc>.<Mail>.<Username>.Value
+        MailPass = XMLSet.<doc>.<Mail>.<Pass>.Value
+        MailHost = XMLSet.<doc>.<Mail>.<Host>.Value
+        MailPort = XMLSet.<doc>.<Mail>.<Port>.Value
+        MailEmpfänger = XMLSet.<doc>.<Mail>.<Empfänger>.Value
+        MailBetreff = XMLSet.<doc>.<Mail>.<Betreff>.Value
+        MailText = XMLSet.<doc>.<Mail>.<Text>.Value
+        MailHTML = XMLSet.<doc>.<Mail>.<HTML>.Value
+        MailSSL = XMLSet.<doc>.<Mail>.<SSL>.Value
+
+        AutoUpdate = XMLSet.<doc>.<Programm>.<AutoUpdate>.Value
+        AutoStart = XMLSet.<doc>.<Programm>.<AutoStart>.Value
+        Devices = XMLSet.<doc>.<Programm>.<Devices>.Value
+        Kundennummer = XMLSet.<doc>.<Programm>.<KdNr>.Value
+        ' Unlike the other program settings, the alarm voltage is read from <Alarm>, not
+        ' <Programm>.
+        AlarmSpg = XMLSet.<doc>.<Alarm>.<Spannung>.Value
+
+    End Sub
+
+    Public Sub SerialsÁbfragen()
+        Dim Seriennummern(20) As String
+        Dim Count As Short = 0
+        ' The 21-slot array declared above is replaced by the returned array, so its length comes
+        ' from Abfrage.
+        Seriennummern = Abfrage.Seriennummern(Kundennummer)
+
+
+        ' VB treats Nothing as equal to "", so null and empty entries are both left uncounted. The
+        ' loop below then takes the first Count entries, which only lines up when all non-empty
+        ' serials come first.
+        For X As Integer = 0 To Seriennummern.Count - 1
+            If Seriennummern(X) <> "" Then
+                Count += 1
+            End If
+        Next
+        ' The Short count is converted to text here. It replaces whatever Devices held from the
+        ' XML or from DevicesAbfragen.
+        Devices = Count
+
+        ' The placeholder at index 0 makes sensor n sit at index n in this list, while ComboBox1
+        ' gets no placeholder. With three serials the combo holds 3 items and this list 4, so
+        ' combo index i maps to SerialArrayAbruf(i + 1).
+        SerialArrayAbruf.Add("0000000")
+
+        For X As Integer = 0 To Count - 1
+            ComboBox1.Items.Add(Seriennummern(X))
+            SerialArrayAbruf.Add(Seriennummern(X))
+        Next
+
+    End Sub
+
+
+    Public Sub SpannungDiagrammArrayFüllen(SerArray As Integer, Lim As Integer)
+        Try
+            ' This is set before anything can fail, so the error text shows which index was being
+            ' read.
+            AktuelleSerialID = "SerialID   " & SerArray
+            ' SerialArray is zero-based: index 0 holds Ch1Ser, unlike SerialArrayAbruf.
+            Dim Serial As String = Convert.ToString(SerialArray.Item(SerArray))
+            ' Lim is an Integer, so only digits reach the LIMIT clause. DESC returns the newest
+            ' rows first, so the points are added to the chart in that order. An unknown serial
+            ' gives no rows and no error.
+            Dim query As String = "Select Wert,Time FROM tblDaten WHERE tblDaten.SerialID = (Select tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = @Serial)  Order By DatenID DESC LIMIT " & Lim & " "
+
+            ' Setting ConnectionString on an open connection throws, so every method sharing conn
+            ' has to leave it closed on both the success and the error path.
+            conn.ConnectionString = Zugang
+
+            ' This inner Catch swallows every database error, such as a NULL Wert or a subquery
+            ' that returns more than one row. The chart is then left empty and Fehlermeldung is
+            ' not reached.
+            Try
+                ' Clearing before the query means a failed read leaves an empty chart instead of
+                ' the previous serial's points.
+                ChartVerlauf.Series("Volt").Points.Clear()
+                conn.Open()
+                Dim r As MySqlDataReader
+
+                Dim sql As String
+                sql = query
+                Dim cmd As New MySqlCommand(sql, conn)
+                cmd.Parameters.AddWithValue("@Serial", Serial)
+                r = cmd.ExecuteReader()
+
+                While r.Read()
+                    ChartVerlauf.Series("Volt").Points.AddXY(r.GetString("Time"), r.GetDecimal("Wert"))
+
+                End While
+                conn.Close()
+
+            Catch ex As Exception
+                conn.Close()
+            End Try
+
+        Catch ex As Exception
+            conn.Close()
+            Fehlermeldung(ex.StackTrace.ToString, 0)
+        End Try
+    End Sub
+
+
+    Public Sub KundenIdAbfragen()
+        Try
+            Dim sda As New MySqlDataAdapter()
+            Dim query As String
+            query = "SELECT KundenID  FROM tblKunde WHERE KdNr=@KdNr"
+
+            Dim cmd As New MySqlCommand()
+            cmd.Connection = conn
+            conn.ConnectionString = Zugang
+            cmd.CommandText = query
+            cmd.Parameters.AddWithValue("@KdNr", Kundennummer)
+            sda.SelectCommand = cmd
+
+            conn.Open()
+
+            ' ExecuteScalar gives Nothing when no customer matches. A NULL KundenID comes back as
+            ' DBNull, which cannot convert to String and ends in the Catch.
+            KundenID = cmd.ExecuteScalar()
+            conn.Close()
+        Catch ex As Exception
+            conn.Close()
+            Fehlermeldung(ex.StackTrace.ToString, 0)
+        End Try
+    End Sub
+
+    Public Sub DevicesAbfragen()
+        Try
+            Dim sda As New MySqlDataAdapter()
+
+            Dim query As String
+            query = "SELECT COUNT(SerialID) As Ergebnis FROM tblSerial WHERE KundenID =@KundenID"
+
+            Dim cmd As New MySqlCommand()
+            cmd.Connection = conn
+            conn.ConnectionString = Zugang
+            cmd.CommandText = query
+            cmd.Parameters.AddWithValue("@KundenID", KundenID)
+            sda.SelectCommand = cmd
+            conn.Open()
+            ' COUNT always returns one row, so a missing customer yields 0 rather than Nothing.
+            ' KundenIdAbfragen must run first, because KundenID is the filter here.
+            Devices = cmd.ExecuteScalar()
+            conn.Close()
+        Catch ex As Exception
+            conn.Close()
+            Fehlermeldung(ex.StackTrace.ToString, 0)
+        End Try
+    End Sub
+
+
+End Class

@@ -1,0 +1,523 @@
+Imports System.IO.Ports
+Imports MySql.Data.MySqlClient
+
+Partial Public Class Form1
+    Inherits MetroSuite.MetroForm
+
+    Private Sub EinstellungenToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles EinstellungenToolStripMenuItem1.Click
+        frmSettings.Show()
+    End Sub
+
+    Private Sub InfoToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles InfoToolStripMenuItem1.Click
+        AboutBox1.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Each tick reads and redraws every device; how often depends on the timer interval set
+    ''' elsewhere.
+    ''' </summary>
+    Private Sub TimerDatenabruf_Tick(sender As Object, e As EventArgs) Handles TimerDatenabruf.Tick
+        SpannungAbrufen()
+    End Sub
+
+
+    ''' <summary>
+    ''' Reads the newest value for each of the first Devices serials, shows it with its time, then
+    ''' sets the window icon. Any exception ends the whole pass, so devices after the failing one
+    ''' keep their old display until a later tick.
+    ''' </summary>
+    Sub SpannungAbrufen()
+        Try
+
+            ' SpannungArray is emptied first so that Insert(a, ...) in the loop, which runs from 0
+            ' upward, puts device a at index a.
+            SpannungArray.Clear()
+            Dim arduinoID As String = "2018141201P"
+            Dim Rueckgabe As String
+            Dim Spannung As String = ""
+            Dim myAdapter As New MySqlDataAdapter
+
+            Dim sqlQuery As String = "SELECT Wert FROM tblDaten, tblSerial WHERE tblDaten.SerialID = (SELECT tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = '" & arduinoID & "')  Order By DatenID DESC LIMIT 1 "     'Datensatz auslesen zum Abruf der neuesten Werte
+
+            Dim sqlComm As New MySqlCommand
+
+            ' The same shared connection is used here and in ZeitAbrufen, so it must be closed
+            ' again before ZeitAbrufen opens it.
+            sqlComm.Connection = conn
+            conn.ConnectionString = Zugang
+
+            For a = 0 To Devices - 1
+                ' Kept so the Catch can report which device was being read.
+                iaktual = a
+                AktuelleSerialID = "SerialNumb   " & SerialArray(a)
+                ' The newest row is the one with the highest DatenID, not the latest Time. Value
+                ' and time come from two separate queries, each taking the highest DatenID at its
+                ' own moment.
+                sqlQuery = "SELECT Wert FROM tblDaten, tblSerial WHERE tblDaten.SerialID = (SELECT tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = @serial)  Order By DatenID DESC LIMIT 1 "     'Datensatz auslesen zum Abruf der neuesten Werte
+                sqlComm.CommandText = sqlQuery
+                ' The command object is reused for every device, so the previous @serial has to be
+                ' removed before adding the new one.
+                sqlComm.Parameters.Clear()
+                sqlComm.Parameters.AddWithValue("@serial", SerialArray(a))
+                myAdapter.SelectCommand = sqlComm
+                ' An empty serial raises error 9999, which jumps to the Catch and stops reading
+                ' the remaining devices.
+                If SerialArray(a) = "" Then
+                    Error 9999
+                End If
+                conn.Open()
+                ' If no row matches the serial, Rueckgabe is Nothing. Replace then throws, and the
+                ' Catch ends this tick.
+                Rueckgabe = sqlComm.ExecuteScalar
+                Dim ostring As String = ","
+                Dim nstring As String = "."
+
+                ' Stored with a dot as decimal separator. SpannungZuweisen turns it back into a
+                ' comma before CDec.
+                Spannung = Rueckgabe.Replace(ostring, nstring)
+                SpannungArray.Insert(a, Spannung)
+                ' Closed before ZeitAbrufen runs, because opening a connection that is already
+                ' open throws.
+                conn.Close()
+
+                SpannungZuweisen(a, Spannung, ZeitAbrufen(a))
+
+            Next
+            ' AlarmAufgelaufen is set by SpannungZuweisen during the loop, so the icon reflects
+            ' only this pass.
+            If AlarmAufgelaufen = True Then
+                Me.Icon = My.Resources.iconfinder_battery_caution_118937
+            Else
+                Me.Icon = My.Resources.iconfinder_battery_118845
+            End If
+            ' Reset so the next tick starts without an alarm until a device sets it again.
+            AlarmAufgelaufen = False
+            If conn.State = ConnectionState.Open Then
+                conn.Close()
+            End If
+            ' Reached only when every device was read without an exception, so these labels show
+            ' the last complete pass.
+            lblAbruf1.Text = Date.Now
+            lblAbruf2.Text = Date.Now
+
+        Catch ex As Exception
+
+            ' Closing here lets the next tick open the connection again after a failure mid-loop.
+            conn.Close()
+            ' The device number is 1-based, matching Battery1 to Battery20.
+            Fehlermeldung(ex.StackTrace.ToString, iaktual + 1)
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Returns the Time of the newest row for device i, formatted as day.month.two-digit year, then
+    ''' 24-hour hours and minutes. On an exception it reports device 0 and returns Nothing, which
+    ''' the caller turns into an empty time text through CStr.
+    ''' </summary>
+    Function ZeitAbrufen(ByVal i As Integer)
+
+        Try
+            Dim arduinoID As String = "2018141201P"
+            Dim Datum As DateTime
+            Dim Zeitstring As String = ""
+            Dim myAdapter As New MySqlDataAdapter
+
+            Dim sqlQuery As String = "SELECT Time FROM tblDaten, tblSerial WHERE tblDaten.SerialID = (SELECT tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = '" & arduinoID & "')  Order By DatenID DESC LIMIT 1 "    'Datensatz auslesen zum Abruf der neuesten Werte
+
+            ' A fresh command per call, so no old parameter needs clearing.
+            Dim sqlComm As New MySqlCommand
+
+            sqlComm.Connection = conn
+            conn.ConnectionString = Zugang
+            sqlQuery = "SELECT Time FROM tblDaten, tblSerial WHERE tblDaten.SerialID = (SELECT tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = @serial)  Order By DatenID DESC LIMIT 1 "
+            sqlComm.CommandText = sqlQuery
+            sqlComm.Parameters.AddWithValue("@serial", SerialArray(i))
+            myAdapter.SelectCommand = sqlComm
+            ' Requires conn to be closed on entry; SpannungAbrufen closes it before calling.
+            conn.Open()
+
+            Datum = sqlComm.ExecuteScalar
+            Zeitstring = Datum.ToString("dd.MM.yy - HH:mm")
+            ' Inserts at index i, so the position of each entry depends on the earlier contents of
+            ' ZeitArray.
+            ZeitArray.Insert(i, Zeitstring)
+            conn.Close()
+            Return Zeitstring
+
+        Catch ex As Exception
+            conn.Close()
+            Fehlermeldung(ex.StackTrace.ToString, 0)
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' Shows value and time on control Battery(i + 1) and checks the value against Ch(i +
+    ''' 1)Grenzwert. An index outside 0 to 19 changes nothing. Any value that CDec cannot read
+    ''' throws to the caller's Catch.
+    ''' </summary>
+    Function SpannungZuweisen(ByVal i As Integer, Spannung As String, Zeitwert As String)
+
+        Select Case i
+            Case 0
+                With Battery1
+                    ' CDec reads the string by the current culture, so the comma form is read as a
+                    ' decimal only where the comma is the decimal separator.
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    ' A value equal to the limit counts as fine and takes the Else branch.
+                    If Spannung < Ch1Grenzwert Then
+                        ' Slot i + 1 holds the alarm count for device i. Counts 0, 1 and 2 pass,
+                        ' so one low stretch sends at most three e-mails. From the fourth low
+                        ' reading on, neither the picture nor AlarmAufgelaufen is set, so the
+                        ' window icon no longer counts this battery.
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        ' A reading at or above the limit ends the low stretch and sets the count
+                        ' back to 0, so the next drop sends e-mails again.
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            ' Cases 1 to 19 repeat case 0 for the next control, limit and alarm slot. A change to
+            ' the alarm rule has to be made in all twenty cases.
+            Case 1
+                With Battery2
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch2Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 2
+                With Battery3
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch3Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+
+            Case 3
+                With Battery4
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch4Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 4
+                With Battery5
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch5Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 5
+                With Battery6
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch6Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 6
+                With Battery7
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch7Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 7
+                With Battery8
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch8Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 8
+                With Battery9
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch9Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 9
+                With Battery10
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch10Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 10
+                With Battery11
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch11Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+
+            Case 11
+                With Battery12
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch12Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 12
+                With Battery13
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch13Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 13
+                With Battery14
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch14Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 14
+                With Battery15
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch15Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 15
+                With Battery16
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch16Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 16
+                With Battery17
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch17Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 17
+                With Battery18
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch18Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 18
+                With Battery19
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch19Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+            Case 19
+                With Battery20
+                    .Spannung = CDec(Spannung.Replace(".", ","))
+                    .DatumZeit = CStr(Zeitwert)
+                    If Spannung < Ch20Grenzwert Then
+                        If AlertArrayList(i + 1) <= 2 Then
+                            .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
+                            AlarmAufgelaufen = True
+                            AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
+                            AlarmEmail(i)
+                            'Meldung
+                        End If
+                    Else
+                        .BackgroundImage = My.Resources.iconfinder_battery_1188451
+                        AlertArrayList(i + 1) = 0
+                    End If
+                End With
+        End Select
+
+        Return True
+
+    End Function
+
+End Class

@@ -1,0 +1,173 @@
+Imports MetroSuite
+Imports System.Data.OleDb
+Imports MySql.Data.MySqlClient
+Imports System.Net.Mail
+Imports System.Xml
+Imports System.Xml.Serialization
+Imports System.Runtime.Serialization.Formatters.Binary
+
+Partial Public Class frmSettings
+    Inherits MetroSuite.MetroForm
+
+    ''' <summary>
+    ''' Einstellungen Schreiben
+    ''' </summary>
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+
+        'AutoStartOption
+        If Not cbAutoStart.Checked = Form1.XMLSet.<doc>.<Programm>.<AutoStart>.Value Then
+            ' This block runs only when the checkbox differs from the stored AutoStart value, so
+            ' an unchanged setting never touches the Startup folder.
+            If cbAutoStart.Checked = True Then
+                Dim myStartUp As String
+                myStartUp = Environment.GetFolderPath(Environment.SpecialFolder.Startup)
+                ' Creates a Shortcut in the Startup
+                Form1.CreateShortcut(myStartUp + "\BatterieMonitor.lnk", My.Application.Info.DirectoryPath + "\BatterieMonitor.exe", "", "", "")
+            Else
+                ' The file name must match the shortcut created above, or disabling will not find
+                ' it.
+                If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\BatterieMonitor.lnk") Then
+                    My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\BatterieMonitor.lnk")
+                Else
+                    ' A missing shortcut is only reported; saving still goes on.
+                    MsgBox("AutoStart wurde bereits Deaktiviert.", MsgBoxStyle.OkOnly, "Autostart Deaktiviert")
+                End If
+
+            End If
+        End If
+
+        ' One instance is reused, and each Encrypt call replaces EncryptedString, so every result
+        ' must be read right after its own call.
+        Dim Crypt As New cCrypt
+        ''''  -> eigentliches einstellungen Speichern
+        Crypt.Encrypt(256, tbMailUser.Text, "<encryption-key>")
+        Form1.MailUser = Crypt.EncryptedString
+
+        ' All six values use the same 256 setting and the same key.
+        Crypt.Encrypt(256, tbMailPass.Text, "<encryption-key>")
+        Form1.MailPass = Crypt.EncryptedString
+
+        Crypt.Encrypt(256, tbMailHost.Text, "<encryption-key>")
+        Form1.MailHost = Crypt.EncryptedString
+
+        Crypt.Encrypt(256, tbMailPort.Text, "<encryption-key>")
+        Form1.MailPort = Crypt.EncryptedString
+
+        Crypt.Encrypt(256, tbPushOverUser.Text, "<encryption-key>")
+        Form1.PushOverUser = Crypt.EncryptedString
+
+        Crypt.Encrypt(256, tbPushOverApplication.Text, "<encryption-key>")
+        Form1.PushOverApplication = Crypt.EncryptedString
+
+
+        ' The Form1 fields are set too, so the running instance holds the same encrypted text that
+        ' is written to the file.
+        Form1.XMLSet.<doc>.<Mail>.<Username>.Value = Form1.MailUser
+        Form1.XMLSet.<doc>.<Mail>.<Pass>.Value = Form1.MailPass
+        Form1.XMLSet.<doc>.<Mail>.<Host>.Value = Form1.MailHost
+        Form1.XMLSet.<doc>.<Mail>.<Port>.Value = Form1.MailPort
+        ' Recipient, subject and body are stored as plain text, unlike the credentials above.
+        Form1.XMLSet.<doc>.<Mail>.<Empfänger>.Value = tbMailEmpf.Text
+        Form1.XMLSet.<doc>.<Mail>.<Betreff>.Value = tbMailBetreff.Text
+        Form1.XMLSet.<doc>.<Mail>.<Text>.Value = tbMailText.Text
+        ' The Boolean is written as the text "True" or "False".
+        Form1.XMLSet.<doc>.<Mail>.<HTML>.Value = cbHTML.Checked
+        Form1.XMLSet.<doc>.<Mail>.<SSL>.Value = cbSSL.Checked
+
+        Form1.XMLSet.<doc>.<PushOver>.<User>.Value = Form1.PushOverUser
+        Form1.XMLSet.<doc>.<PushOver>.<Application>.Value = Form1.PushOverApplication
+        Form1.XMLSet.<doc>.<PushOver>.<Enabled>.Value = cbPushOver.Checked
+
+        Form1.XMLSet.<doc>.<Programm>.<AutoUpdate>.Value = cbAutoUpdate.Checked
+        ' This is written after the shortcut step, so the next save compares against the state
+        ' just applied.
+        Form1.XMLSet.<doc>.<Programm>.<AutoStart>.Value = cbAutoStart.Checked
+        ' The device count comes from Form1, not from a control on this form.
+        Form1.XMLSet.<doc>.<Programm>.<Devices>.Value = Form1.Devices
+        Form1.XMLSet.<doc>.<Programm>.<KdNr>.Value = tbKdNr.Text
+        Form1.XMLSet.<doc>.<Programm>.<Proxy>.Value = cbProxy.Checked
+        ' Proxy IP and port are stored as plain text, unlike the mail port.
+        Form1.XMLSet.<doc>.<Programm>.<IP>.Value = tbIp.Text
+        Form1.XMLSet.<doc>.<Programm>.<Port>.Value = tbPort.Text
+
+        Form1.XMLSet.<doc>.<Alarm>.<Spannung>.Value = cbAlarme.Checked
+
+        ' Each setter changes only the first matching element, and a missing element is skipped
+        ' without error. XElement.Value does not accept Nothing, so every channel needs a selected
+        ' serial number.
+        Form1.XMLSet.<doc>.<Channel1>.<Seriennummer>.Value = ComSerCh1.SelectedItem
+        Form1.XMLSet.<doc>.<Channel1>.<Alias>.Value = tbAliCh1.Text
+        ' The limit is saved exactly as typed, with no number check.
+        Form1.XMLSet.<doc>.<Channel1>.<Grenzwert>.Value = tbGwCh1.Text
+        Form1.XMLSet.<doc>.<Channel2>.<Seriennummer>.Value = ComSerCh2.SelectedItem
+        Form1.XMLSet.<doc>.<Channel2>.<Alias>.Value = tbAliCh2.Text
+        Form1.XMLSet.<doc>.<Channel2>.<Grenzwert>.Value = tbGwCh2.Text
+        Form1.XMLSet.<doc>.<Channel3>.<Seriennummer>.Value = ComSerCh3.SelectedItem
+        Form1.XMLSet.<doc>.<Channel3>.<Alias>.Value = tbAliCh3.Text
+        Form1.XMLSet.<doc>.<Channel3>.<Grenzwert>.Value = tbGwCh3.Text
+        Form1.XMLSet.<doc>.<Channel4>.<Seriennummer>.Value = ComSerCh4.SelectedItem
+        Form1.XMLSet.<doc>.<Channel4>.<Alias>.Value = tbAliCh4.Text
+        Form1.XMLSet.<doc>.<Channel4>.<Grenzwert>.Value = tbGwCh4.Text
+        Form1.XMLSet.<doc>.<Channel5>.<Seriennummer>.Value = ComSerCh5.SelectedItem
+        Form1.XMLSet.<doc>.<Channel5>.<Alias>.Value = tbAliCh5.Text
+        Form1.XMLSet.<doc>.<Channel5>.<Grenzwert>.Value = tbGwCh5.Text
+        Form1.XMLSet.<doc>.<Channel6>.<Seriennummer>.Value = ComSerCh6.SelectedItem
+        Form1.XMLSet.<doc>.<Channel6>.<Alias>.Value = tbAliCh6.Text
+        Form1.XMLSet.<doc>.<Channel6>.<Grenzwert>.Value = tbGwCh6.Text
+        Form1.XMLSet.<doc>.<Channel7>.<Seriennummer>.Value = ComSerCh7.SelectedItem
+        Form1.XMLSet.<doc>.<Channel7>.<Alias>.Value = tbAliCh7.Text
+        Form1.XMLSet.<doc>.<Channel7>.<Grenzwert>.Value = tbGwCh7.Text
+        Form1.XMLSet.<doc>.<Channel8>.<Seriennummer>.Value = ComSerCh8.SelectedItem
+        Form1.XMLSet.<doc>.<Channel8>.<Alias>.Value = tbAliCh8.Text
+        Form1.XMLSet.<doc>.<Channel8>.<Grenzwert>.Value = tbGwCh8.Text
+        Form1.XMLSet.<doc>.<Channel9>.<Seriennummer>.Value = ComSerCh9.SelectedItem
+        Form1.XMLSet.<doc>.<Channel9>.<Alias>.Value = tbAliCh9.Text
+        Form1.XMLSet.<doc>.<Channel9>.<Grenzwert>.Value = tbGwCh9.Text
+        Form1.XMLSet.<doc>.<Channel10>.<Seriennummer>.Value = ComSerCh10.SelectedItem
+        Form1.XMLSet.<doc>.<Channel10>.<Alias>.Value = tbAliCh10.Text
+        Form1.XMLSet.<doc>.<Channel10>.<Grenzwert>.Value = tbGwCh10.Text
+        Form1.XMLSet.<doc>.<Channel11>.<Seriennummer>.Value = ComSerCh11.SelectedItem
+        Form1.XMLSet.<doc>.<Channel11>.<Alias>.Value = tbAliCh11.Text
+        Form1.XMLSet.<doc>.<Channel11>.<Grenzwert>.Value = tbGwCh11.Text
+        Form1.XMLSet.<doc>.<Channel12>.<Seriennummer>.Value = ComSerCh12.SelectedItem
+        Form1.XMLSet.<doc>.<Channel12>.<Alias>.Value = tbAliCh12.Text
+        Form1.XMLSet.<doc>.<Channel12>.<Grenzwert>.Value = tbGwCh12.Text
+        Form1.XMLSet.<doc>.<Channel13>.<Seriennummer>.Value = ComSerCh13.SelectedItem
+        Form1.XMLSet.<doc>.<Channel13>.<Alias>.Value = tbAliCh13.Text
+        Form1.XMLSet.<doc>.<Channel13>.<Grenzwert>.Value = tbGwCh13.Text
+        Form1.XMLSet.<doc>.<Channel14>.<Seriennummer>.Value = ComSerCh14.SelectedItem
+        Form1.XMLSet.<doc>.<Channel14>.<Alias>.Value = tbAliCh14.Text
+        Form1.XMLSet.<doc>.<Channel14>.<Grenzwert>.Value = tbGwCh14.Text
+        Form1.XMLSet.<doc>.<Channel15>.<Seriennummer>.Value = ComSerCh15.SelectedItem
+        Form1.XMLSet.<doc>.<Channel15>.<Alias>.Value = tbAliCh15.Text
+        Form1.XMLSet.<doc>.<Channel15>.<Grenzwert>.Value = tbGwCh15.Text
+        Form1.XMLSet.<doc>.<Channel16>.<Seriennummer>.Value = ComSerCh16.SelectedItem
+        Form1.XMLSet.<doc>.<Channel16>.<Alias>.Value = tbAliCh16.Text
+        Form1.XMLSet.<doc>.<Channel16>.<Grenzwert>.Value = tbGwCh16.Text
+        Form1.XMLSet.<doc>.<Channel17>.<Seriennummer>.Value = ComSerCh17.SelectedItem
+        Form1.XMLSet.<doc>.<Channel17>.<Alias>.Value = tbAliCh17.Text
+        Form1.XMLSet.<doc>.<Channel17>.<Grenzwert>.Value = tbGwCh17.Text
+        Form1.XMLSet.<doc>.<Channel18>.<Seriennummer>.Value = ComSerCh18.SelectedItem
+        Form1.XMLSet.<doc>.<Channel18>.<Alias>.Value = tbAliCh18.Text
+        Form1.XMLSet.<doc>.<Channel18>.<Grenzwert>.Value = tbGwCh18.Text
+        Form1.XMLSet.<doc>.<Channel19>.<Seriennummer>.Value = ComSerCh19.SelectedItem
+        Form1.XMLSet.<doc>.<Channel19>.<Alias>.Value = tbAliCh19.Text
+        Form1.XMLSet.<doc>.<Channel19>.<Grenzwert>.Value = tbGwCh19.Text
+        Form1.XMLSet.<doc>.<Channel20>.<Seriennummer>.Value = ComSerCh20.SelectedItem
+        Form1.XMLSet.<doc>.<Channel20>.<Alias>.Value = tbAliCh20.Text
+        Form1.XMLSet.<doc>.<Channel20>.<Grenzwert>.Value = tbGwCh20.Text
+
+        ' This relative path resolves against the current working directory, which may not be the
+        ' program folder used for the shortcut.
+        Form1.XMLSet.Save("SetBatterieMonitor.xml")
+
+
+        Form1.Write_Log("Einstellungen", "Die Einstellungen wurden geändert, es erfolgt ein Neustart", "")
+        MessageBox.Show("Die Anwendung wird nun neugestartet damit alle Einstellungen übernommen werden.", "Neustart erforderlich", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ' This is set before Restart, so it is already true when Restart closes the open forms.
+        Form1.DoExit = True
+        ' The new settings take effect only through this restart.
+        Application.Restart()
+    End Sub
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmSettings
+    Inherits MetroSuite.MetroForm
+
+End Class
