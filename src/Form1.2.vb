@@ -13,7 +13,6 @@ Partial Public Class Form1
     ''' A single shared connection is created unopened and is shared by the whole application.
     ''' </summary>
     Public Shared conn As MySqlConnection = New MySqlConnection
-    Public Shared Zugang As String = "Server=203.0.113.10; UID=<db-user>; Password=<db-password>; Database=<db-name>"
     ''' <summary>
     ''' Every shared field below reads from this document during type initialization, so it must
     ''' stay declared above them. Shared initializers run in textual order. The file path is
@@ -21,6 +20,8 @@ Partial Public Class Form1
     ''' shared member of Form1 throw a TypeInitializationException.
     ''' </summary>
     Public Shared XMLSet As XDocument = XDocument.Load("SetBatterieMonitor.xml")
+    ' <Programm><Zugang> in SetBatterieMonitor.xml names the database; without it the given server stays.
+    Public Shared Zugang As String = If(XMLSet.<doc>.<Programm>.<Zugang>.Value, "Server=203.0.113.10; UID=<db-user>; Password=<db-password>; Database=<db-name>")
     ''' <summary>
     ''' The XML axis Value property returns the text of the first matching element, or Nothing when
     ''' the element is absent. In that case these settings hold Nothing rather than an empty string.

@@ -1,0 +1,18 @@
+-- Datenbank des BatterieMonitors: Kunden, ihre Sensoren (Seriennummern) und deren Messwerte.
+CREATE TABLE IF NOT EXISTS tblKunde (
+  KundenID INT AUTO_INCREMENT PRIMARY KEY,
+  KdNr VARCHAR(20) NOT NULL UNIQUE
+);
+CREATE TABLE IF NOT EXISTS tblSerial (
+  SerialID INT AUTO_INCREMENT PRIMARY KEY,
+  KundenID INT NOT NULL,
+  Serial VARCHAR(20) NOT NULL UNIQUE,
+  FOREIGN KEY (KundenID) REFERENCES tblKunde (KundenID)
+);
+CREATE TABLE IF NOT EXISTS tblDaten (
+  DatenID INT AUTO_INCREMENT PRIMARY KEY,
+  SerialID INT NOT NULL,
+  Wert DECIMAL(6,2) NOT NULL,
+  Time DATETIME NOT NULL,
+  FOREIGN KEY (SerialID) REFERENCES tblSerial (SerialID)
+);
