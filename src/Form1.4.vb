@@ -9,6 +9,7 @@ Imports AHS_Tec
 Imports nUpdate.Updating
 Imports nUpdate.ProvideTAP
 Imports System.Net.Mail
+Imports Pushover
 Partial Public Class Form1
     Inherits MetroSuite.MetroForm
 
@@ -357,5 +358,73 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Alarm für Gerät i unter seinem Grenzwert: eine E-Mail, wenn der E-Mail Alarm eingeschaltet
+    ''' ist, und eine PushOver-Nachricht, wenn PushOver eingeschaltet ist. Läuft aus dem Timer, daher
+    ''' landet ein Fehler im EventLog und wird weder gezeigt noch geworfen.
+    ''' </summary>
+    Public Sub AlarmEmail(ByVal i As Integer)
+        Dim Crypt As New cCrypt
+        Dim Meldung As String = MailText & vbNewLine & AliasArray(i) & ": " & SpannungArray(i) & " V, " & ZeitArray(i)
+
+        If AlarmSpg Then
+            Try
+                Crypt.Decrypt(256, MailHost, "<encryption-key>")
+                Dim Host As String = Crypt.DecryptedString
+                Crypt.Decrypt(256, MailPort, "<encryption-key>")
+                Dim Port As String = Crypt.DecryptedString
+                Crypt.Decrypt(256, MailUser, "<encryption-key>")
+                Dim User As String = Crypt.DecryptedString
+                Crypt.Decrypt(256, MailPass, "<encryption-key>")
+                MailSenden(Host, Port, User, Crypt.DecryptedString, MailSSL, MailHTML, MailEmpfänger, MailBetreff, Meldung)
+            Catch ex As Exception
+                Write_Log("Mail", "Die Alarm-E-Mail konnte nicht gesendet werden." & vbNewLine & ex.Message, "Eventlog.log")
+            End Try
+        End If
+
+        If PushOverEnabled Then
+            Try
+                Crypt.Decrypt(256, PushOverUser, "<encryption-key>")
+                PushOverUser1 = Crypt.DecryptedString
+                Crypt.Decrypt(256, PushOverApplication, "<encryption-key>")
+                PushOverApplication1 = Crypt.DecryptedString
+                Dim Push As New PushoverClient(PushOverApplication1)
+                Push.Push(MailBetreff, Meldung, PushOverUser1)
+            Catch ex As Exception
+                Write_Log("PushOver", "Die PushOver-Nachricht konnte nicht gesendet werden." & vbNewLine & ex.Message, "Eventlog.log")
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sendet eine E-Mail über den angegebenen Server; mit Passwort meldet sie sich dort an. Ein
+    ''' Fehler geht an den Aufrufer.
+    ''' </summary>
+    Public Shared Sub MailSenden(Host As String, Port As String, User As String, Pass As String, SSL As Boolean, HTML As Boolean, Empfänger As String, Betreff As String, Text As String)
+        Using Mail As New MailMessage(User, Empfänger, Betreff, Text)
+            Mail.IsBodyHtml = HTML
+            Using Smtp As New SmtpClient(Host, CInt(Port))
+                Smtp.EnableSsl = SSL
+                If Pass <> "" Then
+                    Smtp.Credentials = New System.Net.NetworkCredential(User, Pass)
+                End If
+                Smtp.Send(Mail)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Legt eine Verknüpfung an, wie Windows-Programme es tun: über das Shell-Objekt des Windows
+    ''' Script Host.
+    ''' </summary>
+    Public Sub CreateShortcut(ByVal sLinkFile As String, ByVal sTargetFile As String, ByVal sArguments As String, ByVal sDescription As String, ByVal sWorkingDir As String)
+        Dim Shell As Object = CreateObject("WScript.Shell")
+        Dim Link As Object = Shell.CreateShortcut(sLinkFile)
+        Link.TargetPath = sTargetFile
+        Link.Arguments = sArguments
+        Link.Description = sDescription
+        Link.WorkingDirectory = sWorkingDir
+        Link.Save()
+    End Sub
 
 End Class
