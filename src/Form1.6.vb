@@ -520,4 +520,57 @@ Partial Public Class Form1
 
     End Function
 
+    Private Sub BeendeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BeendeToolStripMenuItem.Click
+        DoExit = True
+        Application.Exit()
+    End Sub
+
+    ''' <summary>
+    ''' Jedes Beenden durch das Programm selbst setzt vorher DoExit. Schließt der Benutzer das Fenster,
+    ''' wird erst nachgefragt, und bei Nein bleibt es offen.
+    ''' </summary>
+    Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If DoExit = False Then
+            If MessageBox.Show("Soll die Batterieüberwachung wirklich beendet werden?", "Beenden", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                e.Cancel = True
+            End If
+        End If
+    End Sub
+
+    Private Sub LizenzToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles LizenzToolStripMenuItem1.Click
+        Dim regKeyForm As New MgmLic_frmLicense()
+        If regKeyForm.ShowDialog() = DialogResult.OK Then
+            If MgmLic_EncodeSerial(regKeyForm.txtKey.Text) Then
+                Lizenznummer = regKeyForm.txtKey.Text
+                XMLSet.Elements("doc").Elements("Programm").Elements("Key").Value = Lizenznummer                           'Lizenzkey speichern
+                XMLSet.Save("SetBatterieMonitor.xml")
+                MsgBox("Lizenzschlüssel gültig")
+                MgmLic_Init()
+            Else
+                MsgBox("Lizenzschlüssel ungültig")
+            End If
+        End If
+    End Sub
+
+    Private Sub UpdateToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles UpdateToolStripMenuItem1.Click
+        Update()
+    End Sub
+
+    ''' <summary>
+    ''' Zeichnet das Diagramm für das gewählte Gerät neu. Alle fünf Minuten liegt ein Wert vor, daher
+    ''' hält jede Zeitspanne von comZeit so viele Zeilen.
+    ''' </summary>
+    Private Sub btnAktual_Click(sender As Object, e As EventArgs) Handles btnAktual.Click
+        Dim Zeilen() As Integer = {6, 12, 24, 72, 144}
+        SpannungDiagrammArrayFüllen(comAuswahl.SelectedIndex, Zeilen(comZeit.SelectedIndex))
+    End Sub
+
+    Private Sub btnDrucken_Click(sender As Object, e As EventArgs) Handles btnDrucken.Click
+        ChartVerlauf.Printing.Print(True)
+    End Sub
+
+    Private Sub Page1_Click(sender As Object, e As EventArgs) Handles Page1.Click
+        SpannungAbrufen()
+    End Sub
+
 End Class

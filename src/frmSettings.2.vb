@@ -6,24 +6,24 @@ Partial Public Class frmSettings
     ''' decrypted first and written back into Form1, so after this runs those Form1 fields hold
     ''' plain text instead of their stored form.
     ''' </summary>
-    Private Sub frmSettings_Load(sender As Object, e As EventArgs)
+    Private Sub frmSettings_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' One cCrypt instance serves all six values. Each result is read from DecryptedString
         ' right after its own Decrypt call, so every call must stay directly paired with its read.
         Dim Crypt As New cCrypt
 
         ' Einstellungen aktuell setzen
         'Mail
-        Crypt.Decrypt(256, Form1.MailUser, "YOUR_ENCRYPTION_KEY")
+        Crypt.Decrypt(256, Form1.MailUser, "<encryption-key>")
         Form1.MailUser = Crypt.DecryptedString
-        Crypt.Decrypt(256, Form1.MailPass, "YOUR_ENCRYPTION_KEY")
+        Crypt.Decrypt(256, Form1.MailPass, "<encryption-key>")
         Form1.MailPass = Crypt.DecryptedString
-        Crypt.Decrypt(256, Form1.MailHost, "YOUR_ENCRYPTION_KEY")
+        Crypt.Decrypt(256, Form1.MailHost, "<encryption-key>")
         Form1.MailHost = Crypt.DecryptedString
-        Crypt.Decrypt(256, Form1.MailPort, "YOUR_ENCRYPTION_KEY")
+        Crypt.Decrypt(256, Form1.MailPort, "<encryption-key>")
         Form1.MailPort = Crypt.DecryptedString
-        Crypt.Decrypt(256, Form1.PushOverUser, "YOUR_ENCRYPTION_KEY")
+        Crypt.Decrypt(256, Form1.PushOverUser, "<encryption-key>")
         Form1.PushOverUser = Crypt.DecryptedString
-        Crypt.Decrypt(256, Form1.PushOverApplication, "YOUR_ENCRYPTION_KEY")
+        Crypt.Decrypt(256, Form1.PushOverApplication, "<encryption-key>")
         Form1.PushOverApplication = Crypt.DecryptedString
 
         ' These boxes show the plain text that was just written back into Form1. Editing them does

@@ -170,4 +170,29 @@ Partial Public Class frmSettings
         Application.Restart()
     End Sub
 
+    ''' <summary>
+    ''' Sendet eine Test-E-Mail mit den Werten, die jetzt im Fenster stehen.
+    ''' </summary>
+    Private Sub btnTesten_Click(sender As Object, e As EventArgs) Handles btnTesten.Click
+        Try
+            Form1.MailSenden(tbMailHost.Text, tbMailPort.Text, tbMailUser.Text, tbMailPass.Text, cbSSL.Checked, cbHTML.Checked, tbMailEmpf.Text, tbMailBetreff.Text, tbMailText.Text)
+            MessageBox.Show("Die Test-E-Mail wurde gesendet.", "E-Mail Test", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show("Die Test-E-Mail konnte nicht gesendet werden." & vbNewLine & vbNewLine & ex.Message, "E-Mail Test", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sendet eine Test-Nachricht mit Application Token und User Token aus dem Fenster.
+    ''' </summary>
+    Private Sub BTN_PushOverTest_Click(sender As Object, e As EventArgs) Handles BTN_PushOverTest.Click
+        Try
+            Dim Push As New Pushover.PushoverClient(tbPushOverApplication.Text)
+            Push.Push("BatterieMonitor", "Test-Nachricht vom BatterieMonitor", tbPushOverUser.Text)
+            MessageBox.Show("Die Test-Nachricht wurde gesendet.", "PushOver Test", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show("Die Test-Nachricht konnte nicht gesendet werden." & vbNewLine & vbNewLine & ex.Message, "PushOver Test", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
 End Class
