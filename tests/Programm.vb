@@ -9,9 +9,9 @@ Imports MySql.Data.MySqlClient
 Public Class Kind
     Inherits MarshalByRefObject
 
-    Public Function Lauf(Typ As String, Methode As String) As String
+    Public Function Lauf(Typ As String, Methode As String, Werte() As Object) As String
         Try
-            Type.GetType(Typ).GetMethod(Methode).Invoke(Nothing, Nothing)
+            Type.GetType(Typ).GetMethod(Methode).Invoke(Nothing, Werte)
             Return Nothing
         Catch ex As TargetInvocationException
             Return ex.InnerException.ToString()
@@ -25,6 +25,8 @@ End Class
 ''' Meldungen beantwortet der Test wie ein Mensch: er sucht das offene Fenster und drückt den Knopf.
 ''' </summary>
 Public Module Programm
+    ' Ein Lauf liest Form1 nur in Lambdas: Mono führt den Typinitialisierer von Form1 sonst schon beim
+    ' Übersetzen des Laufs aus, bevor die Einstellungen gespeichert sind.
     Public Const Zugang As String = "Server=127.0.0.1; UID=bm; Password=bm; Database=bmtest"
     Public Const KdNr As String = "555000111"
     Public Const Schluessel As String = "<encryption-key>"
@@ -32,9 +34,13 @@ Public Module Programm
     Public ReadOnly Logbuch As String = Path.Combine(Application.StartupPath, "EventLog.log")
 
     Public Sub ImNeuenProgramm(Test As Action)
+        ImNeuenProgramm(Test, New Object() {})
+    End Sub
+
+    Public Sub ImNeuenProgramm(Test As [Delegate], ParamArray Werte() As Object)
         Dim Domain As AppDomain = AppDomain.CreateDomain("Test", Nothing, AppDomain.CurrentDomain.SetupInformation)
         Dim Kind As Kind = CType(Domain.CreateInstanceAndUnwrap(GetType(Kind).Assembly.FullName, GetType(Kind).FullName), Kind)
-        Dim Text As String = Kind.Lauf(Test.Method.DeclaringType.AssemblyQualifiedName, Test.Method.Name)
+        Dim Text As String = Kind.Lauf(Test.Method.DeclaringType.AssemblyQualifiedName, Test.Method.Name, Werte)
         Try
             AppDomain.Unload(Domain)
         Catch ex As CannotUnloadAppDomainException
@@ -153,6 +159,12 @@ Public Module Programm
     Public Sub Klick(Fenster As Control, Aktion As Action)
         Fenster.BeginInvoke(Aktion)
     End Sub
+
+    ''' <summary>Ein Mausklick auf ein Steuerelement ohne eigene PerformClick-Methode.</summary>
+    Public Function Klicke(Element As Control) As Boolean
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Element, {EventArgs.Empty})
+        Return True
+    End Function
 
     Public Function Lies(Of T)(Fenster As Control, Wert As Func(Of T)) As T
         Return CType(Fenster.Invoke(Wert), T)
