@@ -15,6 +15,11 @@ Public Class Kind
             Return Nothing
         Catch ex As TargetInvocationException
             Return ex.InnerException.ToString()
+        Finally
+            ' Wie am Ende eines Programms: die Registry dieser Domain auf die Platte, für den nächsten Start.
+            Using Lizenz As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\PrisaNia\BatterieMonitor_2.2.0")
+                If Lizenz IsNot Nothing Then Lizenz.Flush()
+            End Using
         End Try
     End Function
 End Class
@@ -40,11 +45,9 @@ Public Module Programm
     Public Sub ImNeuenProgramm(Test As [Delegate], ParamArray Werte() As Object)
         Dim Domain As AppDomain = AppDomain.CreateDomain("Test", Nothing, AppDomain.CurrentDomain.SetupInformation)
         Dim Kind As Kind = CType(Domain.CreateInstanceAndUnwrap(GetType(Kind).Assembly.FullName, GetType(Kind).FullName), Kind)
+        ' Die Domain bleibt geladen: ein Fenster, das ein fehlgeschlagener Test offen ließ, hielte
+        ' AppDomain.Unload auf. Ihre UI-Threads laufen im Hintergrund bis zum Ende des Testlaufs.
         Dim Text As String = Kind.Lauf(Test.Method.DeclaringType.AssemblyQualifiedName, Test.Method.Name, Werte)
-        Try
-            AppDomain.Unload(Domain)
-        Catch ex As CannotUnloadAppDomainException
-        End Try
         If Text IsNot Nothing Then Throw New Xunit.Sdk.XunitException(Text)
     End Sub
 
@@ -122,6 +125,11 @@ Public Module Programm
         If Fehler.Count > 0 Then Throw New InvalidOperationException("Start", Fehler(0))
         Return Fenster
     End Function
+
+    ''' <summary>Wartet, bis Form1_Load ohne Fehler durchgelaufen ist: seine letzte Zeile wählt die Zeitspanne.</summary>
+    Public Sub Geladen(F As Form1)
+        Warte(Function() Lies(F, Function() F.comZeit.SelectedIndex = 0))
+    End Sub
 
     Public Sub Warte(Bedingung As Func(Of Boolean), Optional Sekunden As Integer = 30)
         Dim Ende As Date = Date.Now.AddSeconds(Sekunden)
