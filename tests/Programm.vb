@@ -139,10 +139,20 @@ Public Module Programm
         Loop
     End Sub
 
+    ''' <summary>Die offenen Fenster; ändert der UI-Thread die Liste beim Lesen, wird neu gelesen.</summary>
+    Public Function OffeneFenster() As Form()
+        Do
+            Try
+                Return Application.OpenForms.Cast(Of Form)().ToArray()
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
+    End Function
+
     Public Function Fenster(Of T As Form)() As T
         Dim Gefunden As T = Nothing
         Warte(Function()
-                  Gefunden = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                  Gefunden = OffeneFenster().OfType(Of T)().FirstOrDefault()
                   Return Gefunden IsNot Nothing AndAlso Gefunden.Visible
               End Function)
         Return Gefunden
@@ -152,14 +162,14 @@ Public Module Programm
     Public Function Meldung(Knopf As String) As String
         Dim Box As Form = Nothing
         Warte(Function()
-                  Box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                  Box = OffeneFenster().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
                   Return Box IsNot Nothing
               End Function)
         Dim Felder As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim Text As String = Box.Text & ": " & CStr(Box.GetType().GetField("msgbox_text", Felder).GetValue(Box))
         Dim Knoepfe() As Button = CType(Box.GetType().GetField("buttons", Felder).GetValue(Box), Button())
         Box.BeginInvoke(New Action(Sub() Knoepfe.First(Function(b) b IsNot Nothing AndAlso b.Text = Knopf).PerformClick()))
-        Warte(Function() Not Application.OpenForms.Cast(Of Form)().Contains(Box))
+        Warte(Function() Not OffeneFenster().Contains(Box))
         Return Text
     End Function
 
