@@ -30,4 +30,26 @@ Public Class DiagrammTests
         Assert.Equal(11.3, Lies(F, Function() F.ChartVerlauf.Series("Volt").Points(0).YValues(0)))
         Assert.Equal(11.19, Lies(F, Function() F.ChartVerlauf.Series("Volt").Points(11).YValues(0)))
     End Sub
+
+    <Fact>
+    Public Sub Drucken_oeffnet_den_Druckdialog_des_Diagramms()
+        ImNeuenProgramm(AddressOf Drucken_oeffnet_den_Druckdialog_des_Diagramms_Lauf)
+    End Sub
+
+    Public Shared Sub Drucken_oeffnet_den_Druckdialog_des_Diagramms_Lauf()
+        Kunde("T600001")
+        Messwerte("T600001", 12.1D, 12.2D, 12.3D)
+        Dim Doc As XDocument = Einstellungen()
+        Kanal(Doc, 1, "T600001")
+        Dim F As Form1 = Starte(Doc)
+        Geladen(F)
+        Klick(F, Sub() Klicke(F.btnDrucken))
+        ' Ohne Drucker auf dieser Maschine endet der Test am Druckdialog des Diagramms.
+        Warte(Function() OffeneFenster().Any(Function(D) D.Text = "Print" AndAlso D.Visible))
+        Dim Dialog As Form = OffeneFenster().Single(Function(D) D.Text = "Print")
+        Dim Abbrechen As Button = Lies(Dialog, Function() Dialog.Controls.OfType(Of Button)().Single(Function(B) B.Text = "Cancel"))
+        Klick(Dialog, Sub() Abbrechen.PerformClick())
+        Warte(Function() Not OffeneFenster().Contains(Dialog))
+        Assert.Empty(Fehler)
+    End Sub
 End Class
