@@ -37,12 +37,7 @@ Public Class DiagrammTests
     End Sub
 
     Public Shared Sub Drucken_oeffnet_den_Druckdialog_des_Diagramms_Lauf()
-        Kunde("T600001")
-        Messwerte("T600001", 12.1D, 12.2D, 12.3D)
-        Dim Doc As XDocument = Einstellungen()
-        Kanal(Doc, 1, "T600001")
-        Dim F As Form1 = Starte(Doc)
-        Geladen(F)
+        Dim F As Form1 = StarteMitSensor("T600001", 12.3D)
         Klick(F, Sub() Klicke(F.btnDrucken))
         ' Ohne Drucker auf dieser Maschine endet der Test am Druckdialog des Diagramms.
         Warte(Function() OffeneFenster().Any(Function(D) D.Text = "Print" AndAlso D.Visible))

@@ -3,23 +3,13 @@ Imports Microsoft.Win32
 <Collection("Programm")>
 Public Class MenueTests
 
-    Private Shared Function Programm() As Form1
-        Kunde("T100001")
-        Messwerte("T100001", 12.4D)
-        Dim Doc As XDocument = Einstellungen()
-        Kanal(Doc, 1, "T100001")
-        Dim F As Form1 = Starte(Doc)
-        Geladen(F)
-        Return F
-    End Function
-
     <Fact>
     Public Sub Info_zeigt_Produkt_und_Version()
         ImNeuenProgramm(AddressOf Info_zeigt_Produkt_und_Version_Lauf)
     End Sub
 
     Public Shared Sub Info_zeigt_Produkt_und_Version_Lauf()
-        Dim F As Form1 = Programm()
+        Dim F As Form1 = StarteMitSensor("T100001", 12.4D)
         Klick(F, Sub() F.InfoToolStripMenuItem1.PerformClick())
         Dim Info As AboutBox1 = Fenster(Of AboutBox1)()
         Assert.Equal("BatterieMonitor", Lies(Info, Function() Info.LabelProductName.Text))
@@ -32,7 +22,7 @@ Public Class MenueTests
     End Sub
 
     Public Shared Sub Update_sucht_und_meldet_das_Ergebnis_Lauf()
-        Dim F As Form1 = Programm()
+        Dim F As Form1 = StarteMitSensor("T100001", 12.4D)
         Klick(F, Sub() F.UpdateToolStripMenuItem1.PerformClick())
         Assert.StartsWith("Update: Die Suche nach Updates ist fehlgeschlagen", Meldung("OK"))
     End Sub
@@ -43,7 +33,7 @@ Public Class MenueTests
     End Sub
 
     Public Shared Sub Falscher_Lizenzschluessel_wird_abgelehnt_und_die_Testversion_laeuft_weiter_Lauf()
-        Dim F As Form1 = Programm()
+        Dim F As Form1 = StarteMitSensor("T100001", 12.4D)
         Klick(F, Sub() F.LizenzToolStripMenuItem1.PerformClick())
         Dim Lizenz As MgmLic_frmLicense = Fenster(Of MgmLic_frmLicense)()
         Klick(Lizenz, Sub()
@@ -61,7 +51,7 @@ Public Class MenueTests
     End Sub
 
     Public Shared Sub Abgelaufener_Testzeitraum_fragt_nach_dem_Schluessel_Lauf()
-        Dim F As Form1 = Programm()
+        Dim F As Form1 = StarteMitSensor("T100001", 12.4D)
         Klick(F, Sub() F.BeendeToolStripMenuItem.PerformClick())
         Warte(Function() F.IsDisposed OrElse Not F.Visible)
 

@@ -126,6 +126,17 @@ Public Module Programm
         Return Fenster
     End Function
 
+    ''' <summary>Startet das Programm für den Testkunden mit einem Sensor auf Kanal 1 und wartet, bis es geladen ist.</summary>
+    Public Function StarteMitSensor(Serial As String, Wert As Decimal) As Form1
+        Kunde(Serial)
+        Messwerte(Serial, Wert)
+        Dim Doc As XDocument = Einstellungen()
+        Kanal(Doc, 1, Serial)
+        Dim F As Form1 = Starte(Doc)
+        Geladen(F)
+        Return F
+    End Function
+
     ''' <summary>Wartet, bis Form1_Load ohne Fehler durchgelaufen ist: seine letzte Zeile wählt die Zeitspanne.</summary>
     Public Sub Geladen(F As Form1)
         Warte(Function() Lies(F, Function() F.comZeit.SelectedIndex = 0))

@@ -28,12 +28,7 @@ Public Class StartTests
     End Sub
 
     Public Shared Sub Klick_auf_die_Seite_zeigt_neue_Messwerte_Lauf()
-        Kunde("T200001")
-        Messwerte("T200001", 12.1D)
-        Dim Doc As XDocument = Einstellungen()
-        Kanal(Doc, 1, "T200001")
-        Dim F As Form1 = Starte(Doc)
-        Geladen(F)
+        Dim F As Form1 = StarteMitSensor("T200001", 12.1D)
         Assert.Equal(12.1D, Lies(F, Function() F.Battery1.Spannung))
         Messwerte("T200001", 12.7D)
         Lies(F, Function() Klicke(F.Page1))
@@ -73,12 +68,7 @@ Public Class StartTests
     End Sub
 
     Public Shared Sub Schliessen_fragt_nach_und_Beenden_beendet_Lauf()
-        Kunde("T130001")
-        Messwerte("T130001", 12.2D)
-        Dim Doc As XDocument = Einstellungen()
-        Kanal(Doc, 1, "T130001")
-        Dim F As Form1 = Starte(Doc)
-        Geladen(F)
+        Dim F As Form1 = StarteMitSensor("T130001", 12.2D)
         Klick(F, Sub() F.Close())
         Assert.Contains("beendet", Meldung("No"))
         Assert.True(Lies(F, Function() F.Visible))
