@@ -20,7 +20,6 @@ Namespace IWshRuntimeLibrary
         Public Property Arguments As String = ""
         Public Property Description As String = ""
         Public Property WorkingDirectory As String = ""
-        Public Property IconLocation As String = ""
 
         Public Sub Save()
             Dim folder = Path.GetDirectoryName(FullName)
