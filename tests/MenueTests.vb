@@ -21,8 +21,16 @@ Public Class MenueTests
         ImNeuenProgramm(AddressOf Update_sucht_und_meldet_das_Ergebnis_Lauf)
     End Sub
 
+    ''' <summary>Mit AutoUpdate sucht schon der Start nach Updates (frmUpdate), danach Datei > Update.</summary>
     Public Shared Sub Update_sucht_und_meldet_das_Ergebnis_Lauf()
-        Dim F As Form1 = StarteMitSensor("T100001", 12.4D)
+        Kunde("T100001")
+        Messwerte("T100001", 12.4D)
+        Dim Doc As XDocument = Einstellungen()
+        Kanal(Doc, 1, "T100001")
+        Doc.<doc>.<Programm>.<AutoUpdate>.Value = "True"
+        Dim F As Form1 = Starte(Doc)
+        Assert.StartsWith("Update: Die Suche nach Updates ist fehlgeschlagen", Meldung("OK"))
+        Warte(Function() Not OffeneFenster().OfType(Of frmUpdate)().Any())
         Klick(F, Sub() F.UpdateToolStripMenuItem1.PerformClick())
         Assert.StartsWith("Update: Die Suche nach Updates ist fehlgeschlagen", Meldung("OK"))
     End Sub

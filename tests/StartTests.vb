@@ -62,6 +62,23 @@ Public Class StartTests
         Assert.Contains("ErrID:" & Nummer, File.ReadAllText(Logbuch))
     End Sub
 
+    ''' <summary>Fällt die Datenbank bei einem Abruf aus, meldet das Programm fehlende Sensordaten (Fehler 5) und endet.</summary>
+    <Fact>
+    Public Sub Datenbankfehler_beim_Abruf_beendet_das_Programm()
+        ImNeuenProgramm(AddressOf Datenbankfehler_beim_Abruf_beendet_das_Programm_Lauf)
+    End Sub
+
+    Public Shared Sub Datenbankfehler_beim_Abruf_beendet_das_Programm_Lauf()
+        Dim F As Form1 = StarteMitSensor("T500001", 12.2D)
+        Klick(F, Sub()
+                     Form1.Zugang = Zugang.Replace("Password=bm", "Password=falsch")
+                     Klicke(F.Page1)
+                 End Sub)
+        Assert.StartsWith("Sensordaten fehlen !", Meldung("OK"))
+        Warte(Function() F.IsDisposed OrElse Not F.Visible)
+        Assert.Contains("ErrID:5", File.ReadAllText(Logbuch))
+    End Sub
+
     <Fact>
     Public Sub Schliessen_fragt_nach_und_Beenden_beendet()
         ImNeuenProgramm(AddressOf Schliessen_fragt_nach_und_Beenden_beendet_Lauf)
