@@ -3,6 +3,13 @@ Imports Microsoft.Win32
 <Collection("Programm")>
 Public Class MenueTests
 
+    Private Shared Sub FalschenSchluesselEingeben(Lizenz As MgmLic_frmLicense)
+        Klick(Lizenz, Sub()
+                          Lizenz.txtKey.Text = "ABCDE-12345-ABCDE-12345"
+                          Lizenz.btnOK.PerformClick()
+                      End Sub)
+    End Sub
+
     <Fact>
     Public Sub Info_zeigt_Produkt_und_Version()
         ImNeuenProgramm(AddressOf Info_zeigt_Produkt_und_Version_Lauf)
@@ -44,10 +51,7 @@ Public Class MenueTests
         Dim F As Form1 = StarteMitSensor("T100001", 12.4D)
         Klick(F, Sub() F.LizenzToolStripMenuItem1.PerformClick())
         Dim Lizenz As MgmLic_frmLicense = Fenster(Of MgmLic_frmLicense)()
-        Klick(Lizenz, Sub()
-                          Lizenz.txtKey.Text = "ABCDE-12345-ABCDE-12345"
-                          Lizenz.btnOK.PerformClick()
-                      End Sub)
+        FalschenSchluesselEingeben(Lizenz)
         Assert.EndsWith("Lizenzschlüssel ungültig", Meldung("OK"))
         Assert.True(Lies(F, Function() F.Visible AndAlso F.lblTestlizenz.Visible AndAlso F.LizenzToolStripMenuItem1.Available))
     End Sub
@@ -78,10 +82,7 @@ Public Class MenueTests
             F = Starte(Einstellungen())
             Dim Abfrage As MgmLic_frmLicense = Fenster(Of MgmLic_frmLicense)()
             Assert.Equal("Testzeitraum abgelaufen", Lies(Abfrage, Function() Abfrage.lblGrund.Text))
-            Klick(Abfrage, Sub()
-                               Abfrage.txtKey.Text = "ABCDE-12345-ABCDE-12345"
-                               Abfrage.btnOK.PerformClick()
-                           End Sub)
+            FalschenSchluesselEingeben(Abfrage)
             Assert.EndsWith("Lizenzschlüssel ungültig", Meldung("OK"))
             Warte(Function() F.IsDisposed OrElse Not F.Visible)
         Finally
