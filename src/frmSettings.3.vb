@@ -93,67 +93,67 @@ Partial Public Class frmSettings
         Form1.XMLSet.<doc>.<Alarm>.<Spannung>.Value = cbAlarme.Checked
 
         ' Each setter changes only the first matching element, and a missing element is skipped
-        ' without error. XElement.Value does not accept Nothing, so every channel needs a selected
-        ' serial number.
-        Form1.XMLSet.<doc>.<Channel1>.<Seriennummer>.Value = ComSerCh1.SelectedItem
+        ' without error. XElement.Value does not accept Nothing, so a channel without a selected
+        ' serial number keeps its stored one.
+        Form1.XMLSet.<doc>.<Channel1>.<Seriennummer>.Value = If(ComSerCh1.SelectedItem, Form1.Ch1Ser)
         Form1.XMLSet.<doc>.<Channel1>.<Alias>.Value = tbAliCh1.Text
         ' The limit is saved exactly as typed, with no number check.
         Form1.XMLSet.<doc>.<Channel1>.<Grenzwert>.Value = tbGwCh1.Text
-        Form1.XMLSet.<doc>.<Channel2>.<Seriennummer>.Value = ComSerCh2.SelectedItem
+        Form1.XMLSet.<doc>.<Channel2>.<Seriennummer>.Value = If(ComSerCh2.SelectedItem, Form1.Ch2Ser)
         Form1.XMLSet.<doc>.<Channel2>.<Alias>.Value = tbAliCh2.Text
         Form1.XMLSet.<doc>.<Channel2>.<Grenzwert>.Value = tbGwCh2.Text
-        Form1.XMLSet.<doc>.<Channel3>.<Seriennummer>.Value = ComSerCh3.SelectedItem
+        Form1.XMLSet.<doc>.<Channel3>.<Seriennummer>.Value = If(ComSerCh3.SelectedItem, Form1.Ch3Ser)
         Form1.XMLSet.<doc>.<Channel3>.<Alias>.Value = tbAliCh3.Text
         Form1.XMLSet.<doc>.<Channel3>.<Grenzwert>.Value = tbGwCh3.Text
-        Form1.XMLSet.<doc>.<Channel4>.<Seriennummer>.Value = ComSerCh4.SelectedItem
+        Form1.XMLSet.<doc>.<Channel4>.<Seriennummer>.Value = If(ComSerCh4.SelectedItem, Form1.Ch4Ser)
         Form1.XMLSet.<doc>.<Channel4>.<Alias>.Value = tbAliCh4.Text
         Form1.XMLSet.<doc>.<Channel4>.<Grenzwert>.Value = tbGwCh4.Text
-        Form1.XMLSet.<doc>.<Channel5>.<Seriennummer>.Value = ComSerCh5.SelectedItem
+        Form1.XMLSet.<doc>.<Channel5>.<Seriennummer>.Value = If(ComSerCh5.SelectedItem, Form1.Ch5Ser)
         Form1.XMLSet.<doc>.<Channel5>.<Alias>.Value = tbAliCh5.Text
         Form1.XMLSet.<doc>.<Channel5>.<Grenzwert>.Value = tbGwCh5.Text
-        Form1.XMLSet.<doc>.<Channel6>.<Seriennummer>.Value = ComSerCh6.SelectedItem
+        Form1.XMLSet.<doc>.<Channel6>.<Seriennummer>.Value = If(ComSerCh6.SelectedItem, Form1.Ch6Ser)
         Form1.XMLSet.<doc>.<Channel6>.<Alias>.Value = tbAliCh6.Text
         Form1.XMLSet.<doc>.<Channel6>.<Grenzwert>.Value = tbGwCh6.Text
-        Form1.XMLSet.<doc>.<Channel7>.<Seriennummer>.Value = ComSerCh7.SelectedItem
+        Form1.XMLSet.<doc>.<Channel7>.<Seriennummer>.Value = If(ComSerCh7.SelectedItem, Form1.Ch7Ser)
         Form1.XMLSet.<doc>.<Channel7>.<Alias>.Value = tbAliCh7.Text
         Form1.XMLSet.<doc>.<Channel7>.<Grenzwert>.Value = tbGwCh7.Text
-        Form1.XMLSet.<doc>.<Channel8>.<Seriennummer>.Value = ComSerCh8.SelectedItem
+        Form1.XMLSet.<doc>.<Channel8>.<Seriennummer>.Value = If(ComSerCh8.SelectedItem, Form1.Ch8Ser)
         Form1.XMLSet.<doc>.<Channel8>.<Alias>.Value = tbAliCh8.Text
         Form1.XMLSet.<doc>.<Channel8>.<Grenzwert>.Value = tbGwCh8.Text
-        Form1.XMLSet.<doc>.<Channel9>.<Seriennummer>.Value = ComSerCh9.SelectedItem
+        Form1.XMLSet.<doc>.<Channel9>.<Seriennummer>.Value = If(ComSerCh9.SelectedItem, Form1.Ch9Ser)
         Form1.XMLSet.<doc>.<Channel9>.<Alias>.Value = tbAliCh9.Text
         Form1.XMLSet.<doc>.<Channel9>.<Grenzwert>.Value = tbGwCh9.Text
-        Form1.XMLSet.<doc>.<Channel10>.<Seriennummer>.Value = ComSerCh10.SelectedItem
+        Form1.XMLSet.<doc>.<Channel10>.<Seriennummer>.Value = If(ComSerCh10.SelectedItem, Form1.Ch10Ser)
         Form1.XMLSet.<doc>.<Channel10>.<Alias>.Value = tbAliCh10.Text
         Form1.XMLSet.<doc>.<Channel10>.<Grenzwert>.Value = tbGwCh10.Text
-        Form1.XMLSet.<doc>.<Channel11>.<Seriennummer>.Value = ComSerCh11.SelectedItem
+        Form1.XMLSet.<doc>.<Channel11>.<Seriennummer>.Value = If(ComSerCh11.SelectedItem, Form1.Ch11Ser)
         Form1.XMLSet.<doc>.<Channel11>.<Alias>.Value = tbAliCh11.Text
         Form1.XMLSet.<doc>.<Channel11>.<Grenzwert>.Value = tbGwCh11.Text
-        Form1.XMLSet.<doc>.<Channel12>.<Seriennummer>.Value = ComSerCh12.SelectedItem
+        Form1.XMLSet.<doc>.<Channel12>.<Seriennummer>.Value = If(ComSerCh12.SelectedItem, Form1.Ch12Ser)
         Form1.XMLSet.<doc>.<Channel12>.<Alias>.Value = tbAliCh12.Text
         Form1.XMLSet.<doc>.<Channel12>.<Grenzwert>.Value = tbGwCh12.Text
-        Form1.XMLSet.<doc>.<Channel13>.<Seriennummer>.Value = ComSerCh13.SelectedItem
+        Form1.XMLSet.<doc>.<Channel13>.<Seriennummer>.Value = If(ComSerCh13.SelectedItem, Form1.Ch13Ser)
         Form1.XMLSet.<doc>.<Channel13>.<Alias>.Value = tbAliCh13.Text
         Form1.XMLSet.<doc>.<Channel13>.<Grenzwert>.Value = tbGwCh13.Text
-        Form1.XMLSet.<doc>.<Channel14>.<Seriennummer>.Value = ComSerCh14.SelectedItem
+        Form1.XMLSet.<doc>.<Channel14>.<Seriennummer>.Value = If(ComSerCh14.SelectedItem, Form1.Ch14Ser)
         Form1.XMLSet.<doc>.<Channel14>.<Alias>.Value = tbAliCh14.Text
         Form1.XMLSet.<doc>.<Channel14>.<Grenzwert>.Value = tbGwCh14.Text
-        Form1.XMLSet.<doc>.<Channel15>.<Seriennummer>.Value = ComSerCh15.SelectedItem
+        Form1.XMLSet.<doc>.<Channel15>.<Seriennummer>.Value = If(ComSerCh15.SelectedItem, Form1.Ch15Ser)
         Form1.XMLSet.<doc>.<Channel15>.<Alias>.Value = tbAliCh15.Text
         Form1.XMLSet.<doc>.<Channel15>.<Grenzwert>.Value = tbGwCh15.Text
-        Form1.XMLSet.<doc>.<Channel16>.<Seriennummer>.Value = ComSerCh16.SelectedItem
+        Form1.XMLSet.<doc>.<Channel16>.<Seriennummer>.Value = If(ComSerCh16.SelectedItem, Form1.Ch16Ser)
         Form1.XMLSet.<doc>.<Channel16>.<Alias>.Value = tbAliCh16.Text
         Form1.XMLSet.<doc>.<Channel16>.<Grenzwert>.Value = tbGwCh16.Text
-        Form1.XMLSet.<doc>.<Channel17>.<Seriennummer>.Value = ComSerCh17.SelectedItem
+        Form1.XMLSet.<doc>.<Channel17>.<Seriennummer>.Value = If(ComSerCh17.SelectedItem, Form1.Ch17Ser)
         Form1.XMLSet.<doc>.<Channel17>.<Alias>.Value = tbAliCh17.Text
         Form1.XMLSet.<doc>.<Channel17>.<Grenzwert>.Value = tbGwCh17.Text
-        Form1.XMLSet.<doc>.<Channel18>.<Seriennummer>.Value = ComSerCh18.SelectedItem
+        Form1.XMLSet.<doc>.<Channel18>.<Seriennummer>.Value = If(ComSerCh18.SelectedItem, Form1.Ch18Ser)
         Form1.XMLSet.<doc>.<Channel18>.<Alias>.Value = tbAliCh18.Text
         Form1.XMLSet.<doc>.<Channel18>.<Grenzwert>.Value = tbGwCh18.Text
-        Form1.XMLSet.<doc>.<Channel19>.<Seriennummer>.Value = ComSerCh19.SelectedItem
+        Form1.XMLSet.<doc>.<Channel19>.<Seriennummer>.Value = If(ComSerCh19.SelectedItem, Form1.Ch19Ser)
         Form1.XMLSet.<doc>.<Channel19>.<Alias>.Value = tbAliCh19.Text
         Form1.XMLSet.<doc>.<Channel19>.<Grenzwert>.Value = tbGwCh19.Text
-        Form1.XMLSet.<doc>.<Channel20>.<Seriennummer>.Value = ComSerCh20.SelectedItem
+        Form1.XMLSet.<doc>.<Channel20>.<Seriennummer>.Value = If(ComSerCh20.SelectedItem, Form1.Ch20Ser)
         Form1.XMLSet.<doc>.<Channel20>.<Alias>.Value = tbAliCh20.Text
         Form1.XMLSet.<doc>.<Channel20>.<Grenzwert>.Value = tbGwCh20.Text
 

@@ -20,6 +20,8 @@ Public Class EinstellungenTests
     Public Shared Sub Einstellungen_zeigen_und_speichern_die_Werte_Lauf()
         Dim Doc As XDocument = Einstellungen()
         Doc.<doc>.<Mail>.<Pass>.Value = Verschluesselt("altes-passwort")
+        ' Ein Kanal, dessen Seriennummer nicht in der Liste steht, behält sie.
+        Kanal(Doc, 3, "T799999")
         Dim S As frmSettings = Einstellungsfenster(Doc)
         Assert.Equal({"altes-passwort", KdNr, "T700001"}, Lies(S, Function() {S.tbMailPass.Text, S.tbKdNr.Text, CStr(S.ComSerCh1.SelectedItem)}))
         Assert.Equal({"0000000", "T700001"}, Lies(S, Function() S.ComSerCh2.Items.Cast(Of String)().ToArray()))
@@ -34,6 +36,7 @@ Public Class EinstellungenTests
         Dim Gespeichert As XDocument = XDocument.Load("SetBatterieMonitor.xml")
         Assert.Equal("555000222", Gespeichert.<doc>.<Programm>.<KdNr>.Value)
         Assert.Equal("T700001", Gespeichert.<doc>.<Channel2>.<Seriennummer>.Value)
+        Assert.Equal("T799999", Gespeichert.<doc>.<Channel3>.<Seriennummer>.Value)
         Dim Pass As String = Gespeichert.<doc>.<Mail>.<Pass>.Value
         Assert.DoesNotContain("neues-passwort", Pass)
         Dim Crypt As New cCrypt
