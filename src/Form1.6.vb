@@ -167,8 +167,10 @@ Partial Public Class Form1
                     ' decimal only where the comma is the decimal separator.
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    ' A value equal to the limit counts as fine and takes the Else branch.
-                    If Spannung < Ch1Grenzwert Then
+                    ' Val reads both texts with a dot as decimal separator, so value and limit are
+                    ' compared as numbers. A value equal to the limit counts as fine and takes the
+                    ' Else branch.
+                    If Val(Spannung) < Val(Ch1Grenzwert) Then
                         ' Slot i + 1 holds the alarm count for device i. Counts 0, 1 and 2 pass,
                         ' so one low stretch sends at most three e-mails. From the fourth low
                         ' reading on, neither the picture nor AlarmAufgelaufen is set, so the
@@ -193,7 +195,7 @@ Partial Public Class Form1
                 With Battery2
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch2Grenzwert Then
+                    If Val(Spannung) < Val(Ch2Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -210,7 +212,7 @@ Partial Public Class Form1
                 With Battery3
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch3Grenzwert Then
+                    If Val(Spannung) < Val(Ch3Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -228,7 +230,7 @@ Partial Public Class Form1
                 With Battery4
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch4Grenzwert Then
+                    If Val(Spannung) < Val(Ch4Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -245,7 +247,7 @@ Partial Public Class Form1
                 With Battery5
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch5Grenzwert Then
+                    If Val(Spannung) < Val(Ch5Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -262,7 +264,7 @@ Partial Public Class Form1
                 With Battery6
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch6Grenzwert Then
+                    If Val(Spannung) < Val(Ch6Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -279,7 +281,7 @@ Partial Public Class Form1
                 With Battery7
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch7Grenzwert Then
+                    If Val(Spannung) < Val(Ch7Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -296,7 +298,7 @@ Partial Public Class Form1
                 With Battery8
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch8Grenzwert Then
+                    If Val(Spannung) < Val(Ch8Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -313,7 +315,7 @@ Partial Public Class Form1
                 With Battery9
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch9Grenzwert Then
+                    If Val(Spannung) < Val(Ch9Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -330,7 +332,7 @@ Partial Public Class Form1
                 With Battery10
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch10Grenzwert Then
+                    If Val(Spannung) < Val(Ch10Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -347,7 +349,7 @@ Partial Public Class Form1
                 With Battery11
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch11Grenzwert Then
+                    If Val(Spannung) < Val(Ch11Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -365,7 +367,7 @@ Partial Public Class Form1
                 With Battery12
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch12Grenzwert Then
+                    If Val(Spannung) < Val(Ch12Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -382,7 +384,7 @@ Partial Public Class Form1
                 With Battery13
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch13Grenzwert Then
+                    If Val(Spannung) < Val(Ch13Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -399,7 +401,7 @@ Partial Public Class Form1
                 With Battery14
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch14Grenzwert Then
+                    If Val(Spannung) < Val(Ch14Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -416,7 +418,7 @@ Partial Public Class Form1
                 With Battery15
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch15Grenzwert Then
+                    If Val(Spannung) < Val(Ch15Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -433,7 +435,7 @@ Partial Public Class Form1
                 With Battery16
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch16Grenzwert Then
+                    If Val(Spannung) < Val(Ch16Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -450,7 +452,7 @@ Partial Public Class Form1
                 With Battery17
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch17Grenzwert Then
+                    If Val(Spannung) < Val(Ch17Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -467,7 +469,7 @@ Partial Public Class Form1
                 With Battery18
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch18Grenzwert Then
+                    If Val(Spannung) < Val(Ch18Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -484,7 +486,7 @@ Partial Public Class Form1
                 With Battery19
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch19Grenzwert Then
+                    If Val(Spannung) < Val(Ch19Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True
@@ -501,7 +503,7 @@ Partial Public Class Form1
                 With Battery20
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
-                    If Spannung < Ch20Grenzwert Then
+                    If Val(Spannung) < Val(Ch20Grenzwert) Then
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
                             AlarmAufgelaufen = True

@@ -44,5 +44,9 @@ Public Class AlarmTests
         Messwerte("T300001", 11.9D)
         Lies(F, Function() Klicke(F.Page1))
         Warte(Function() Post.Anzahl() = 4)
+        ' Unter 10 V: Spannung und Grenzwert werden als Zahlen verglichen, nicht als Text.
+        Messwerte("T300001", 9.5D)
+        Lies(F, Function() Klicke(F.Page1))
+        Warte(Function() Post.Anzahl() = 5)
     End Sub
 End Class
