@@ -171,13 +171,13 @@ Partial Public Class Form1
                     ' compared as numbers. A value equal to the limit counts as fine and takes the
                     ' Else branch.
                     If Val(Spannung) < Val(Ch1Grenzwert) Then
-                        ' Slot i + 1 holds the alarm count for device i. Counts 0, 1 and 2 pass,
-                        ' so one low stretch sends at most three e-mails. From the fourth low
-                        ' reading on, neither the picture nor AlarmAufgelaufen is set, so the
-                        ' window icon no longer counts this battery.
+                        ' Every low reading counts for the window icon. Slot i + 1 holds the alarm
+                        ' count for device i. Counts 0, 1 and 2 pass, so one low stretch sends at
+                        ' most three e-mails; from the fourth low reading on the picture stays as
+                        ' it is.
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -196,9 +196,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch2Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -213,9 +213,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch3Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -231,9 +231,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch4Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -248,9 +248,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch5Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -265,9 +265,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch6Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -282,9 +282,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch7Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -299,9 +299,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch8Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -316,9 +316,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch9Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -333,9 +333,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch10Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -350,9 +350,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch11Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -368,9 +368,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch12Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -385,9 +385,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch13Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -402,9 +402,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch14Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -419,9 +419,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch15Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -436,9 +436,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch16Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -453,9 +453,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch17Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -470,9 +470,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch18Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -487,9 +487,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch19Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
@@ -504,9 +504,9 @@ Partial Public Class Form1
                     .Spannung = CDec(Spannung.Replace(".", ","))
                     .DatumZeit = CStr(Zeitwert)
                     If Val(Spannung) < Val(Ch20Grenzwert) Then
+                        AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
                             .BackgroundImage = My.Resources.iconfinder_battery_caution_1189371
-                            AlarmAufgelaufen = True
                             AlertArrayList(i + 1) = AlertArrayList(i + 1) + 1
                             AlarmEmail(i)
                             'Meldung
