@@ -29,9 +29,10 @@ Partial Public Class Form1
     Sub SpannungAbrufen()
         Try
 
-            ' SpannungArray is emptied first so that Insert(a, ...) in the loop, which runs from 0
-            ' upward, puts device a at index a.
+            ' SpannungArray and ZeitArray are emptied first so that Insert(a, ...) in the loop,
+            ' which runs from 0 upward, puts device a at index a.
             SpannungArray.Clear()
+            ZeitArray.Clear()
             Dim arduinoID As String = "2018141201P"
             Dim Rueckgabe As String
             Dim Spannung As String = ""
@@ -140,8 +141,7 @@ Partial Public Class Form1
 
             Datum = sqlComm.ExecuteScalar
             Zeitstring = Datum.ToString("dd.MM.yy - HH:mm")
-            ' Inserts at index i, so the position of each entry depends on the earlier contents of
-            ' ZeitArray.
+            ' SpannungAbrufen empties ZeitArray before its loop, so this puts device i at index i.
             ZeitArray.Insert(i, Zeitstring)
             conn.Close()
             Return Zeitstring
