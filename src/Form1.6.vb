@@ -114,8 +114,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Returns the Time of the newest row for device i, formatted as day.month.two-digit year, then
-    ''' 24-hour hours and minutes. On an exception it reports device 0 and returns Nothing, which
-    ''' the caller turns into an empty time text through CStr.
+    ''' 24-hour hours and minutes. An exception goes on to the caller's Catch, which reports it for
+    ''' this device and ends the pass.
     ''' </summary>
     Function ZeitAbrufen(ByVal i As Integer)
 
@@ -148,7 +148,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
             conn.Close()
-            Fehlermeldung(ex.StackTrace.ToString, 0)
+            Throw
         End Try
 
     End Function
