@@ -285,8 +285,9 @@ Partial Public Class Form1
                 Battery19.Visible = False
                 Battery20.Visible = False
             ' First count that needs the second page. This branch and every one after it still
-            ' hide Page2 at the start and show it again after Battery10. As a result, Page2 ends
-            ' up visible exactly when Battery11 does.
+            ' hide Page2 at the start and show and enable it again after Battery10, so it works
+            ' again after a count of 0 or 1 disabled it. As a result, Page2 ends up visible
+            ' exactly when Battery11 does.
             Case 11
                 Page2.Visible = False
                 Battery1.Visible = True
@@ -302,6 +303,7 @@ Partial Public Class Form1
                 ' This later assignment overrides the False set at the top of the branch. If the
                 ' two lines were swapped, Page2 would stay hidden even though Battery11 is shown.
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = False
                 Battery13.Visible = False
@@ -327,6 +329,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = False
@@ -350,6 +353,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
@@ -373,6 +377,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
@@ -396,6 +401,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
@@ -419,6 +425,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
@@ -442,6 +449,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
@@ -465,6 +473,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
@@ -488,6 +497,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
@@ -514,6 +524,7 @@ Partial Public Class Form1
                 Battery9.Visible = True
                 Battery10.Visible = True
                 Page2.Visible = True
+                Page2.Enabled = True
                 Battery11.Visible = True
                 Battery12.Visible = True
                 Battery13.Visible = True
