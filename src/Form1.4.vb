@@ -276,9 +276,8 @@ Partial Public Class Form1
             ' has to leave it closed on both the success and the error path.
             conn.ConnectionString = Zugang
 
-            ' This inner Catch swallows every database error, such as a NULL Wert or a subquery
-            ' that returns more than one row. The chart is then left empty and Fehlermeldung is
-            ' not reached.
+            ' A database error in this inner Try, such as a NULL Wert or a subquery that returns
+            ' more than one row, leaves the chart empty and is reported through Fehlermeldung.
             Try
                 ' Clearing before the query means a failed read leaves an empty chart instead of
                 ' the previous serial's points.
@@ -300,6 +299,7 @@ Partial Public Class Form1
 
             Catch ex As Exception
                 conn.Close()
+                Fehlermeldung(ex.StackTrace.ToString, 0)
             End Try
 
         Catch ex As Exception
