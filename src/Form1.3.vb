@@ -37,6 +37,11 @@ Partial Public Class Form1
         Marshal.StructureToPtr(struct_IPI, intptrStruct, True)
 
         InternetSetOption(IntPtr.Zero, INTERNET_OPTION_PROXY, intptrStruct, Marshal.SizeOf(struct_IPI))
+
+        ' Freeing memory, InternetSetOption keeps its own copy
+        Marshal.FreeCoTaskMem(intptrStruct)
+        Marshal.FreeHGlobal(struct_IPI.proxy)
+        Marshal.FreeHGlobal(struct_IPI.proxyBypass)
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
