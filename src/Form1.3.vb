@@ -104,7 +104,13 @@ Partial Public Class Form1
                     comAuswahl.Items.Add(AliasArray(i))
                 Next
 
-                comAuswahl.SelectedIndex = 0
+                ' A customer without devices leaves the list empty; then there is no chart to
+                ' refresh, as without a customer number.
+                If comAuswahl.Items.Count > 0 Then
+                    comAuswahl.SelectedIndex = 0
+                Else
+                    btnAktual.Enabled = False
+                End If
                 comZeit.SelectedIndex = 0
 
             Else
