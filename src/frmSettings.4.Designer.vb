@@ -1,4 +1,0 @@
-Partial Class frmSettings
-    Inherits MetroSuite.MetroForm
-
-End Class
