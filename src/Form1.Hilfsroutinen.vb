@@ -227,7 +227,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Public Sub SerialsÁbfragen()
+    Public Sub SerialsAbfragen()
         Dim Seriennummern(20) As String
         Dim Count As Short = 0
         ' The 21-slot array declared above is replaced by the returned array, so its length comes

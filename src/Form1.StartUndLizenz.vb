@@ -88,7 +88,7 @@ Partial Public Class Form1
                     MessageBox.Show("Sie müssen zuerst eine Zugangsnnummer eingeben ! ", "Zugangsnummer fehlt", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
 
-                SerialsÁbfragen()
+                SerialsAbfragen()
 
                 DevicesAnzeigen()
                 SerialArrayFüllen()
