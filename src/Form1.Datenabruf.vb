@@ -555,7 +555,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub UpdateToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles UpdateToolStripMenuItem1.Click
-        Update()
+        UpdateSuchen()
     End Sub
 
     ''' <summary>

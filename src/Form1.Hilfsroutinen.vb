@@ -16,7 +16,7 @@ Partial Public Class Form1
 
 
 
-    Public Sub Update()
+    Public Sub UpdateSuchen()
         Dim UpdateManager = New UpdateManager(New Uri("http://updates.example/BatterieMonitor/Update/updates.json"), "<RSAKeyValue><Modulus>n2IpsUc1ZAMldRwel9gsxN84G+k2gUcyS7qmH4a/lsbLu0n7v4nlguHx6YBuaM9IAoeBTlTY1gsdpXfEUKn4BXxtJrPBP9mLsfxAxdV9TeTMms8N88xZQWtaYkYFDiO8R2AxfAKrqDVZAhCHXn09eQNnqqx3K45iryDI00+flEWFO/46Axu/sDqhnjHKYEC2AqwntgQs/M7bAl/+MXisd9XEaQ/kJQrlnjR8UYFo03vkdZJDqO1utpQSCUtXVe6aT0PO1dRjjkM/z6OUXcqdaNDniYMaRedqTRw9V3SC/EfpI3XjypIziJ5SagYZ+gPvmQV/6aHqo73Hr+9OWt0tRo+NTlyEpljG+pbOaV0EoThQNqne4uiXIYqlzCObhkAbNZcMakVPa/sIjpU4MPmoDsk6vxU3h3IIoSUkYCzenOc8cMxI8zmk2dggh+v++AY3LN2aUkvRAV4JZvscXD+lgmfcQkb8l4HwzNGARNpAdR5qyOqjTUmmKKK6EH5xJ6Tfn0hTqxp+536sNzo5ncoOY2h7xqwxv8v7ls/YqcIT1HQtiFUsX79uXi66cuwxLO1B52ph00jzbq7pB9gFNJ5jWhNlaVQhpKaeKfZhevKuDp4nBq+J9LnqN0q8/OTQCYmoLrl4JztY6bz3gZ7v5VFLYG3LDyLoNAvDMJe+4NJm4qV/1jhdtFq33oQKovYQLDADK/VtsBKttyhZBaBSF3l3jrbPWbDXCs+hPbvoi6ncUE+Z70Rfn2FKv5qPIZy1tsHK6ySIOvqceBd68bsowZrfRFANynTUWGuj6U2Q8pZaU0WCD8uhjnVQt8ZJle6kGsSiokcrCjV2nDncZw3PDokItqKB2EBLZUZjCZvqOt0smis950pDd7UUzkZBbpzOhK9COv2fd7BjEFAC2A8Tyx/UzynZvytbTnkP2Vn84ZIKBoIDSb6tHpgM+sSrYOEoabYjW3VpsNMVOmoJsz7Mj9k/aaG/rWkzBblNttXzonHyNId/0lYAkFDUn34djFmavaGpSnPe2zo6hDDgEKtCoXHitF6YDa59IyM8PAbEgnUCnNJnusneAA9yzJVfDA5CUG6TOdvjuwcaCX8QAX4FpO8PPMMKq+8z1htGbv2ZoExh9WwmN1/aHlCM6AbppjcEe7zbCb0Vsqrgex4eLpDi3AlOKqq0Dh7BP2+FFINT++JcCtVEQlacDOVv1+B85aHp4+RSZuDKuiXqIdhMchJseOTOK3cfAJkeDTxK/YsQsv3LsDokESknxVASltauq5aaJQpvimOL+f2v2oq+2/tL8aXpVdYvlDpw8mSMDz+qUQ17CCGHFaJfPUSolprlIE79W3/LeJr/98hLR9lBIClbJgRJhQ==</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>",
                                                            New System.Globalization.CultureInfo("de-DE"))
 

@@ -5,7 +5,7 @@
 Public Class frmUpdate
 
     Private Sub frmUpdate_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Form1.Update()
+        Form1.UpdateSuchen()
         Me.Close()
     End Sub
 End Class
