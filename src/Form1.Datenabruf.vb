@@ -1,4 +1,3 @@
-Imports System.IO.Ports
 Imports MySql.Data.MySqlClient
 
 Partial Public Class Form1

@@ -1,9 +1,3 @@
-Imports Batterie
-
-Imports MySql.Data.MySqlClient
-
-Imports Pushover
-
 Partial Public Class Form1
     Inherits MetroSuite.MetroForm
 

@@ -1,13 +1,7 @@
 Imports MySql.Data.MySqlClient
-Imports System.Xml
-Imports System.Xml.Linq
-Imports System.Text
-Imports System.Math
 Imports System.IO
 Imports System.Threading
-Imports AHS_Tec
 Imports nUpdate.Updating
-Imports nUpdate.ProvideTAP
 Imports System.Net.Mail
 Imports Pushover
 Partial Public Class Form1

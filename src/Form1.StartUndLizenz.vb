@@ -1,15 +1,8 @@
-Imports System.Xml
 Imports System.IO
 Imports System.Reflection
-Imports System.Data.SqlClient
-Imports System.Net.Mail
 Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
-Imports System.Timers
 Imports System.Net
-Imports AHS_Tec
-Imports System.Windows.Forms.DataVisualization.Charting
-
 
 Partial Public Class Form1
     Inherits MetroSuite.MetroForm

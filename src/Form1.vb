@@ -1,15 +1,4 @@
-Imports TALSAZO_Tec
-Imports MetroSuite
-Imports MySql.Data.MySqlClient
-Imports Updater.nUpdate
-Imports System.ComponentModel
 Imports System.Runtime.InteropServices
-Imports nUpdate.Updating
-Imports System.Xml.Serialization
-Imports System.Math
-Imports Batterie
-Imports Pushover
-Imports updateSystemDotNet
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1

@@ -1,11 +1,3 @@
-Imports MetroSuite
-Imports System.Data.OleDb
-Imports MySql.Data.MySqlClient
-Imports System.Net.Mail
-Imports System.Xml
-Imports System.Xml.Serialization
-Imports System.Runtime.Serialization.Formatters.Binary
-
 Partial Public Class frmSettings
     Inherits MetroSuite.MetroForm
 

@@ -1,12 +1,5 @@
 Imports System.ComponentModel
 
-Imports MySql.Data.MySqlClient
-Imports System.Security.Cryptography
-
-Imports System.Xml
-Imports System.Math
-Imports updateSystemDotNet.Controller
-
 Partial Public Class frmSettings
     Inherits MetroSuite.MetroForm
 
