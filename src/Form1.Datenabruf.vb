@@ -105,7 +105,7 @@ Partial Public Class Form1
             ' Closing here lets the next tick open the connection again after a failure mid-loop.
             conn.Close()
             ' The device number is 1-based, matching Battery1 to Battery20.
-            Fehlermeldung(ex.StackTrace.ToString, iaktual + 1)
+            Fehlermeldung(ex.StackTrace, iaktual + 1)
 
         End Try
 
@@ -165,7 +165,7 @@ Partial Public Class Form1
                     ' CDec reads the string by the current culture, so the comma form is read as a
                     ' decimal only where the comma is the decimal separator.
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     ' Val reads both texts with a dot as decimal separator, so value and limit are
                     ' compared as numbers. A value equal to the limit counts as fine and takes the
                     ' Else branch.
@@ -193,7 +193,7 @@ Partial Public Class Form1
             Case 1
                 With Battery2
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch2Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -210,7 +210,7 @@ Partial Public Class Form1
             Case 2
                 With Battery3
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch3Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -228,7 +228,7 @@ Partial Public Class Form1
             Case 3
                 With Battery4
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch4Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -245,7 +245,7 @@ Partial Public Class Form1
             Case 4
                 With Battery5
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch5Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -262,7 +262,7 @@ Partial Public Class Form1
             Case 5
                 With Battery6
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch6Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -279,7 +279,7 @@ Partial Public Class Form1
             Case 6
                 With Battery7
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch7Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -296,7 +296,7 @@ Partial Public Class Form1
             Case 7
                 With Battery8
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch8Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -313,7 +313,7 @@ Partial Public Class Form1
             Case 8
                 With Battery9
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch9Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -330,7 +330,7 @@ Partial Public Class Form1
             Case 9
                 With Battery10
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch10Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -347,7 +347,7 @@ Partial Public Class Form1
             Case 10
                 With Battery11
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch11Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -365,7 +365,7 @@ Partial Public Class Form1
             Case 11
                 With Battery12
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch12Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -382,7 +382,7 @@ Partial Public Class Form1
             Case 12
                 With Battery13
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch13Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -399,7 +399,7 @@ Partial Public Class Form1
             Case 13
                 With Battery14
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch14Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -416,7 +416,7 @@ Partial Public Class Form1
             Case 14
                 With Battery15
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch15Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -433,7 +433,7 @@ Partial Public Class Form1
             Case 15
                 With Battery16
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch16Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -450,7 +450,7 @@ Partial Public Class Form1
             Case 16
                 With Battery17
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch17Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -467,7 +467,7 @@ Partial Public Class Form1
             Case 17
                 With Battery18
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch18Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -484,7 +484,7 @@ Partial Public Class Form1
             Case 18
                 With Battery19
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch19Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then
@@ -501,7 +501,7 @@ Partial Public Class Form1
             Case 19
                 With Battery20
                     .Spannung = CDec(Spannung.Replace(".", ","))
-                    .DatumZeit = CStr(Zeitwert)
+                    .DatumZeit = Zeitwert
                     If Val(Spannung) < Val(Ch20Grenzwert) Then
                         AlarmAufgelaufen = True
                         If AlertArrayList(i + 1) <= 2 Then

@@ -293,12 +293,12 @@ Partial Public Class Form1
 
             Catch ex As Exception
                 conn.Close()
-                Fehlermeldung(ex.StackTrace.ToString, 0)
+                Fehlermeldung(ex.StackTrace, 0)
             End Try
 
         Catch ex As Exception
             conn.Close()
-            Fehlermeldung(ex.StackTrace.ToString, 0)
+            Fehlermeldung(ex.StackTrace, 0)
         End Try
     End Sub
 
@@ -324,7 +324,7 @@ Partial Public Class Form1
             conn.Close()
         Catch ex As Exception
             conn.Close()
-            Fehlermeldung(ex.StackTrace.ToString, 0)
+            Fehlermeldung(ex.StackTrace, 0)
         End Try
     End Sub
 
@@ -348,7 +348,7 @@ Partial Public Class Form1
             conn.Close()
         Catch ex As Exception
             conn.Close()
-            Fehlermeldung(ex.StackTrace.ToString, 0)
+            Fehlermeldung(ex.StackTrace, 0)
         End Try
     End Sub
 
