@@ -69,12 +69,10 @@ Partial Public Class Form1
                 ' If no row matches the serial, Rueckgabe is Nothing. Replace then throws, and the
                 ' Catch ends this tick.
                 Rueckgabe = sqlComm.ExecuteScalar
-                Dim ostring As String = ","
-                Dim nstring As String = "."
 
                 ' Stored with a dot as decimal separator. SpannungZuweisen turns it back into a
                 ' comma before CDec.
-                Spannung = Rueckgabe.Replace(ostring, nstring)
+                Spannung = Rueckgabe.Replace(",", ".")
                 SpannungArray.Insert(a, Spannung)
                 ' Closed before ZeitAbrufen runs, because opening a connection that is already
                 ' open throws.

@@ -222,10 +222,8 @@ Partial Public Class Form1
     End Sub
 
     Public Sub SerialsAbfragen()
-        Dim Seriennummern(20) As String
+        Dim Seriennummern() As String
         Dim Count As Short = 0
-        ' The 21-slot array declared above is replaced by the returned array, so its length comes
-        ' from Abfrage.
         Seriennummern = Abfrage.Seriennummern(Kundennummer)
 
 
@@ -279,9 +277,7 @@ Partial Public Class Form1
                 conn.Open()
                 Dim r As MySqlDataReader
 
-                Dim sql As String
-                sql = query
-                Dim cmd As New MySqlCommand(sql, conn)
+                Dim cmd As New MySqlCommand(query, conn)
                 cmd.Parameters.AddWithValue("@Serial", Serial)
                 r = cmd.ExecuteReader()
 
