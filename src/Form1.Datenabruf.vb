@@ -35,7 +35,6 @@ Partial Public Class Form1
             Dim arduinoID As String = "2018141201P"
             Dim Rueckgabe As String
             Dim Spannung As String = ""
-            Dim myAdapter As New MySqlDataAdapter
 
             Dim sqlQuery As String = "SELECT Wert FROM tblDaten, tblSerial WHERE tblDaten.SerialID = (SELECT tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = '" & arduinoID & "')  Order By DatenID DESC LIMIT 1 "     'Datensatz auslesen zum Abruf der neuesten Werte
 
@@ -59,7 +58,6 @@ Partial Public Class Form1
                 ' removed before adding the new one.
                 sqlComm.Parameters.Clear()
                 sqlComm.Parameters.AddWithValue("@serial", SerialArray(a))
-                myAdapter.SelectCommand = sqlComm
                 ' An empty serial raises error 9999, which jumps to the Catch and stops reading
                 ' the remaining devices.
                 If SerialArray(a) = "" Then
@@ -120,7 +118,6 @@ Partial Public Class Form1
             Dim arduinoID As String = "2018141201P"
             Dim Datum As DateTime
             Dim Zeitstring As String = ""
-            Dim myAdapter As New MySqlDataAdapter
 
             Dim sqlQuery As String = "SELECT Time FROM tblDaten, tblSerial WHERE tblDaten.SerialID = (SELECT tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = '" & arduinoID & "')  Order By DatenID DESC LIMIT 1 "    'Datensatz auslesen zum Abruf der neuesten Werte
 
@@ -132,7 +129,6 @@ Partial Public Class Form1
             sqlQuery = "SELECT Time FROM tblDaten, tblSerial WHERE tblDaten.SerialID = (SELECT tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = @serial)  Order By DatenID DESC LIMIT 1 "
             sqlComm.CommandText = sqlQuery
             sqlComm.Parameters.AddWithValue("@serial", SerialArray(i))
-            myAdapter.SelectCommand = sqlComm
             ' Requires conn to be closed on entry; SpannungAbrufen closes it before calling.
             conn.Open()
 

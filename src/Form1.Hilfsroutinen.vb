@@ -301,7 +301,6 @@ Partial Public Class Form1
 
     Public Sub KundenIdAbfragen()
         Try
-            Dim sda As New MySqlDataAdapter()
             Dim query As String
             query = "SELECT KundenID  FROM tblKunde WHERE KdNr=@KdNr"
 
@@ -310,7 +309,6 @@ Partial Public Class Form1
             conn.ConnectionString = Zugang
             cmd.CommandText = query
             cmd.Parameters.AddWithValue("@KdNr", Kundennummer)
-            sda.SelectCommand = cmd
 
             conn.Open()
 
@@ -326,8 +324,6 @@ Partial Public Class Form1
 
     Public Sub DevicesAbfragen()
         Try
-            Dim sda As New MySqlDataAdapter()
-
             Dim query As String
             query = "SELECT COUNT(SerialID) As Ergebnis FROM tblSerial WHERE KundenID =@KundenID"
 
@@ -336,7 +332,6 @@ Partial Public Class Form1
             conn.ConnectionString = Zugang
             cmd.CommandText = query
             cmd.Parameters.AddWithValue("@KundenID", KundenID)
-            sda.SelectCommand = cmd
             conn.Open()
             ' COUNT always returns one row, so a missing customer yields 0 rather than Nothing.
             ' KundenIdAbfragen must run first, because KundenID is the filter here.
