@@ -3,29 +3,12 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Form1
     Inherits MetroSuite.MetroForm
 
-    ''' <summary>
-    ''' WithEvents lets shared handlers attach through Handles clauses. Assigning a new instance to
-    ''' this field moves those handlers to the new object.
-    ''' </summary>
     Private Shared WithEvents CheckUpdate As New TALSAZO_Tec.CheckForUpdate
 
-    ''' <summary>
-    ''' A single shared connection is created unopened and is shared by the whole application.
-    ''' </summary>
     Public Shared conn As MySqlConnection = New MySqlConnection
-    ''' <summary>
-    ''' Every shared field below reads from this document during type initialization, so it must
-    ''' stay declared above them. Shared initializers run in textual order. The file path is
-    ''' relative to the working directory. A missing or malformed file makes the first use of any
-    ''' shared member of Form1 throw a TypeInitializationException.
-    ''' </summary>
     Public Shared XMLSet As XDocument = XDocument.Load("SetBatterieMonitor.xml")
     ' <Programm><Zugang> in SetBatterieMonitor.xml names the database; without it the given server stays.
     Public Shared Zugang As String = If(XMLSet.<doc>.<Programm>.<Zugang>.Value, "Server=203.0.113.10; UID=<db-user>; Password=<db-password>; Database=<db-name>")
-    ''' <summary>
-    ''' The XML axis Value property returns the text of the first matching element, or Nothing when
-    ''' the element is absent. In that case these settings hold Nothing rather than an empty string.
-    ''' </summary>
     Public Shared MailUser As String = XMLSet.<doc>.<Mail>.<Username>.Value
     Public Shared MailPass As String = XMLSet.<doc>.<Mail>.<Pass>.Value
     Public Shared MailHost As String = XMLSet.<doc>.<Mail>.<Host>.Value
@@ -39,10 +22,6 @@ Partial Public Class Form1
     Public Shared PushOverUser1 As String = ""
     Public Shared PushOverApplication As String = XMLSet.<doc>.<PushOver>.<Application>.Value
     Public Shared PushOverApplication1 As String = ""
-    ''' <summary>
-    ''' Flags such as Enabled, AutoUpdate and AutoStart stay strings. Comparing them is a text
-    ''' comparison, not a Boolean test.
-    ''' </summary>
     Public Shared PushOverEnabled As String = XMLSet.<doc>.<PushOver>.<Enabled>.Value
     Public Shared AutoUpdate As String = XMLSet.<doc>.<Programm>.<AutoUpdate>.Value
     Public Shared AutoStart As String = XMLSet.<doc>.<Programm>.<AutoStart>.Value
@@ -51,11 +30,6 @@ Partial Public Class Form1
     Public Shared Lizenznummer As String = XMLSet.<doc>.<Programm>.<Key>.Value
     Public Shared Lizenzname As String = XMLSet.<doc>.<Programm>.<Name>.Value
     Public Shared AlarmSpg As String = XMLSet.<doc>.<Alarm>.<Spannung>.Value
-    ''' <summary>
-    ''' There are twenty channel blocks, Channel1 to Channel20, each with a serial number, alias and
-    ''' limit. The values are kept as raw text, so any numeric use has to handle Nothing, empty and
-    ''' unparsable input.
-    ''' </summary>
     Public Shared Ch1Ser As String = XMLSet.<doc>.<Channel1>.<Seriennummer>.Value
     Public Shared Ch1Alias As String = XMLSet.<doc>.<Channel1>.<Alias>.Value
     Public Shared Ch1Grenzwert As String = XMLSet.<doc>.<Channel1>.<Grenzwert>.Value
@@ -116,14 +90,7 @@ Partial Public Class Form1
     Public Shared Ch20Ser As String = XMLSet.<doc>.<Channel20>.<Seriennummer>.Value
     Public Shared Ch20Alias As String = XMLSet.<doc>.<Channel20>.<Alias>.Value
     Public Shared Ch20Grenzwert As String = XMLSet.<doc>.<Channel20>.<Grenzwert>.Value
-    ''' <summary>
-    ''' A single shared command object serves every caller. Its text and parameters persist from one
-    ''' use to the next unless reset.
-    ''' </summary>
     Public Shared cmd As New MySqlCommand
-    ''' <summary>
-    ''' These lists are untyped, so every element comes back as Object and needs a cast.
-    ''' </summary>
     Public Shared AlertArrayList As New ArrayList
     Public Shared SerialArray As New ArrayList
     Public Shared SerialArrayAbruf As New ArrayList

@@ -15,8 +15,6 @@ Partial Public Class Form1
                                                            New System.Globalization.CultureInfo("de-DE"))
 
 
-        ' SynchronizationContext.Current is the form's context only when this runs on the UI
-        ' thread. On other threads it can be Nothing.
         Dim UpdateManagerForm = New UpdaterUI(UpdateManager, SynchronizationContext.Current)
         UpdateManagerForm.ShowUserInterface()
 
@@ -24,15 +22,10 @@ Partial Public Class Form1
 
     Public Sub Fehlermeldung(ErrString As String, dev As Integer)
 
-        ' Err.Number follows the exception last caught by a VB Catch, so this has to be called
-        ' from inside the Catch block. ErrString only shows up in the Case Else text, and dev only
-        ' in case 9999.
         Select Case Err.Number
             Case 5 'Char in INT
                 Write_Log(Err.Number, "Fehler! Es liegen zu einem Sensor keine Daten mehr vor." & vbNewLine & vbNewLine & "Bitte wenden Sie sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Eventlog.log")
                 MessageBox.Show("Fehler! Es liegen zu einem Sensor keine Daten mehr vor." & vbNewLine & vbNewLine & "Bitte wenden Sie sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Sensordaten fehlen !", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                ' This is set before Application.Exit, so it is already True while the forms
-                ' close.
                 DoExit = True
                 Application.Exit()
             Case 91 'Massenmeldung
@@ -42,8 +35,6 @@ Partial Public Class Form1
                 lblAbruf2.BackColor = System.Drawing.Color.Red
                 lblAbruf1.Text = "FEHLER"
                 lblAbruf2.Text = "FEHLER"
-                ' After Stop, TimerDatenabruf raises no further Tick events until something starts
-                ' it again.
                 TimerDatenabruf.Stop()
             Case 9999
                 Write_Log(Err.Number, "Fehler beim Datenabruf! Die Hinterlegte Seriennummer bei Sensor " & dev & " ist nicht korrekt/existiert nicht." & vbNewLine & vbNewLine & "Bitte prüfen Sie die eingegebene Seriennummer oder wenden sich an den Support." & vbNewLine & vbNewLine & vbNewLine & "ID :  " & AktuelleSerialID & vbNewLine & "Fehlernummer :  " & Err.Number, "Eventlog.log")
@@ -66,8 +57,6 @@ Partial Public Class Form1
 
     Public Sub Write_Log(ByVal ID As String, ByVal Message As String, Optional ByVal LogFileName As String = "")
 
-        ' Whatever name the caller passes, the log always goes to EventLog.log next to the
-        ' executable.
         LogFileName = Application.StartupPath & "\EventLog.log"
 
 
@@ -75,7 +64,6 @@ Partial Public Class Form1
             ' Create a new log file if one does NOT exist. If the file exists - Append to the previous line
             Dim LogDatei As StreamWriter = File.AppendText(LogFileName)
 
-            ' Each WriteLine that ends in vbNewLine leaves an extra blank line in the file.
             LogDatei.WriteLine("###########################################" & vbNewLine)
             LogDatei.WriteLine("ErrID:" & ID & vbNewLine)
             LogDatei.WriteLine(Now)
@@ -92,10 +80,6 @@ Partial Public Class Form1
 
     End Sub
 
-    ''' <summary>
-    ''' Battery n receives the Ch n alias, so the control numbers and the field numbers must stay
-    ''' aligned.
-    ''' </summary>
     Public Sub BezeichnungZuweisen()
         Battery1.Bezeichnung = Ch1Alias
         Battery2.Bezeichnung = Ch2Alias
@@ -120,10 +104,6 @@ Partial Public Class Form1
 
     End Sub
 
-    ''' <summary>
-    ''' Entries are only appended, never cleared. On the first call Ch n lands at index n - 1, and a
-    ''' second call doubles the list. The alias and limit lists behave the same way.
-    ''' </summary>
     Public Sub SerialArrayFüllen()
         SerialArray.Add(Ch1Ser)
         SerialArray.Add(Ch2Ser)
@@ -196,10 +176,6 @@ Partial Public Class Form1
         GrenzWertArray.Add(Ch20Grenzwert)
     End Sub
 
-    ''' <summary>
-    ''' The XML axis .Value yields Nothing when an element is missing, so any setting here may be
-    ''' Nothing. Serials, aliases and limits are not read here.
-    ''' </summary>
     Public Sub Werte()
         MailUser = XMLSet.<doc>.<Mail>.<Username>.Value
         MailPass = XMLSet.<doc>.<Mail>.<Pass>.Value
@@ -215,8 +191,6 @@ Partial Public Class Form1
         AutoStart = XMLSet.<doc>.<Programm>.<AutoStart>.Value
         Devices = XMLSet.<doc>.<Programm>.<Devices>.Value
         Kundennummer = XMLSet.<doc>.<Programm>.<KdNr>.Value
-        ' Unlike the other program settings, the alarm voltage is read from <Alarm>, not
-        ' <Programm>.
         AlarmSpg = XMLSet.<doc>.<Alarm>.<Spannung>.Value
 
     End Sub
@@ -227,21 +201,13 @@ Partial Public Class Form1
         Seriennummern = Abfrage.Seriennummern(Kundennummer)
 
 
-        ' VB treats Nothing as equal to "", so null and empty entries are both left uncounted. The
-        ' loop below then takes the first Count entries, which only lines up when all non-empty
-        ' serials come first.
         For X As Integer = 0 To Seriennummern.Count - 1
             If Seriennummern(X) <> "" Then
                 Count += 1
             End If
         Next
-        ' The Short count is converted to text here. It replaces whatever Devices held from the
-        ' XML or from DevicesAbfragen.
         Devices = Count
 
-        ' The placeholder at index 0 makes sensor n sit at index n in this list, while ComboBox1
-        ' gets no placeholder. With three serials the combo holds 3 items and this list 4, so
-        ' combo index i maps to SerialArrayAbruf(i + 1).
         SerialArrayAbruf.Add("0000000")
 
         For X As Integer = 0 To Count - 1
@@ -254,25 +220,13 @@ Partial Public Class Form1
 
     Public Sub SpannungDiagrammArrayFüllen(SerArray As Integer, Lim As Integer)
         Try
-            ' This is set before anything can fail, so the error text shows which index was being
-            ' read.
             AktuelleSerialID = "SerialID   " & SerArray
-            ' SerialArray is zero-based: index 0 holds Ch1Ser, unlike SerialArrayAbruf.
             Dim Serial As String = Convert.ToString(SerialArray.Item(SerArray))
-            ' Lim is an Integer, so only digits reach the LIMIT clause. DESC returns the newest
-            ' rows first, so the points are added to the chart in that order. An unknown serial
-            ' gives no rows and no error.
             Dim query As String = "Select Wert,Time FROM tblDaten WHERE tblDaten.SerialID = (Select tblSerial.SerialID FROM tblSerial Where tblSerial.Serial = @Serial)  Order By DatenID DESC LIMIT " & Lim & " "
 
-            ' Setting ConnectionString on an open connection throws, so every method sharing conn
-            ' has to leave it closed on both the success and the error path.
             conn.ConnectionString = Zugang
 
-            ' A database error in this inner Try, such as a NULL Wert or a subquery that returns
-            ' more than one row, leaves the chart empty and is reported through Fehlermeldung.
             Try
-                ' Clearing before the query means a failed read leaves an empty chart instead of
-                ' the previous serial's points.
                 ChartVerlauf.Series("Volt").Points.Clear()
                 conn.Open()
                 Dim r As MySqlDataReader
@@ -312,8 +266,6 @@ Partial Public Class Form1
 
             conn.Open()
 
-            ' ExecuteScalar gives Nothing when no customer matches. A NULL KundenID comes back as
-            ' DBNull, which cannot convert to String and ends in the Catch.
             KundenID = cmd.ExecuteScalar()
             conn.Close()
         Catch ex As Exception
@@ -333,8 +285,6 @@ Partial Public Class Form1
             cmd.CommandText = query
             cmd.Parameters.AddWithValue("@KundenID", KundenID)
             conn.Open()
-            ' COUNT always returns one row, so a missing customer yields 0 rather than Nothing.
-            ' KundenIdAbfragen must run first, because KundenID is the filter here.
             Devices = cmd.ExecuteScalar()
             conn.Close()
         Catch ex As Exception

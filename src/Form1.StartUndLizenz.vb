@@ -7,9 +7,6 @@ Imports System.Net
 Partial Public Class Form1
     Inherits MetroSuite.MetroForm
 
-    'public Variablen
-    'Demofunktion
-
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -1,14 +1,7 @@
 Partial Public Class frmSettings
     Inherits MetroSuite.MetroForm
 
-    ''' <summary>
-    ''' Copies Form1's current settings into the controls. The six credential and server values are
-    ''' decrypted first and written back into Form1, so after this runs those Form1 fields hold
-    ''' plain text instead of their stored form.
-    ''' </summary>
     Private Sub frmSettings_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ' One cCrypt instance serves all six values. Each result is read from DecryptedString
-        ' right after its own Decrypt call, so every call must stay directly paired with its read.
         Dim Crypt As New cCrypt
 
         ' Einstellungen aktuell setzen
@@ -26,16 +19,12 @@ Partial Public Class frmSettings
         Crypt.Decrypt(256, Form1.PushOverApplication, "<encryption-key>")
         Form1.PushOverApplication = Crypt.DecryptedString
 
-        ' These boxes show the plain text that was just written back into Form1. Editing them does
-        ' not change Form1 here.
         tbMailUser.Text = Form1.MailUser
         tbMailPass.Text = Form1.MailPass
         tbMailHost.Text = Form1.MailHost
         tbMailPort.Text = Form1.MailPort
         cbHTML.Checked = Form1.MailHTML
         cbSSL.Checked = Form1.MailSSL
-        ' Subject, recipient, body, customer number and the switches below are shown as stored,
-        ' without any decryption.
         tbMailBetreff.Text = Form1.MailBetreff
         tbMailEmpf.Text = Form1.MailEmpfänger
         tbMailText.Text = Form1.MailText
@@ -58,9 +47,6 @@ Partial Public Class frmSettings
 
         ' Alle Einstellungen aus den Settings setzen
         ComSerCh1.SelectedItem = Form1.Ch1Ser
-        ' The serial boxes were filled just before this block. If a saved serial is missing from
-        ' SerialArrayAbruf, its box stays unselected, while the alias and threshold are still
-        ' shown.
         tbAliCh1.Text = Form1.Ch1Alias
         tbGwCh1.Text = Form1.Ch1Grenzwert
         ComSerCh2.SelectedItem = Form1.Ch2Ser
@@ -122,16 +108,7 @@ Partial Public Class frmSettings
         tbGwCh20.Text = Form1.Ch20Grenzwert
     End Sub
 
-    ''' <summary>
-    ''' Must run before the SelectedItem assignments in frmSettings_Load. SelectedItem only selects
-    ''' an entry already present in Items, so unfilled lists would leave every channel without a
-    ''' selection.
-    ''' </summary>
     Sub ComboBoxen_fuellen()
-        ' Every channel gets the same serials in SerialArrayAbruf order. Items are appended and
-        ' never cleared, so a second call lists each serial twice, and a duplicate in
-        ' SerialArrayAbruf appears twice in every box. An empty SerialArrayAbruf leaves all twenty
-        ' boxes empty.
         For count = 0 To Form1.SerialArrayAbruf.Count - 1
             ComSerCh1.Items.Add(Form1.SerialArrayAbruf(count))
             ComSerCh2.Items.Add(Form1.SerialArrayAbruf(count))

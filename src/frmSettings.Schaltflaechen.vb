@@ -8,34 +8,26 @@ Partial Public Class frmSettings
 
         'AutoStartOption
         If Not cbAutoStart.Checked = Form1.XMLSet.<doc>.<Programm>.<AutoStart>.Value Then
-            ' This block runs only when the checkbox differs from the stored AutoStart value, so
-            ' an unchanged setting never touches the Startup folder.
             If cbAutoStart.Checked = True Then
                 Dim myStartUp As String
                 myStartUp = Environment.GetFolderPath(Environment.SpecialFolder.Startup)
                 ' Creates a Shortcut in the Startup
                 Form1.CreateShortcut(myStartUp + "\BatterieMonitor.lnk", My.Application.Info.DirectoryPath + "\BatterieMonitor.exe", "", "", "")
             Else
-                ' The file name must match the shortcut created above, or disabling will not find
-                ' it.
                 If My.Computer.FileSystem.FileExists(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\BatterieMonitor.lnk") Then
                     My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\BatterieMonitor.lnk")
                 Else
-                    ' A missing shortcut is only reported; saving still goes on.
                     MsgBox("AutoStart wurde bereits Deaktiviert.", MsgBoxStyle.OkOnly, "Autostart Deaktiviert")
                 End If
 
             End If
         End If
 
-        ' One instance is reused, and each Encrypt call replaces EncryptedString, so every result
-        ' must be read right after its own call.
         Dim Crypt As New cCrypt
         ''''  -> eigentliches einstellungen Speichern
         Crypt.Encrypt(256, tbMailUser.Text, "<encryption-key>")
         Form1.MailUser = Crypt.EncryptedString
 
-        ' All six values use the same 256 setting and the same key.
         Crypt.Encrypt(256, tbMailPass.Text, "<encryption-key>")
         Form1.MailPass = Crypt.EncryptedString
 
@@ -52,17 +44,13 @@ Partial Public Class frmSettings
         Form1.PushOverApplication = Crypt.EncryptedString
 
 
-        ' The Form1 fields are set too, so the running instance holds the same encrypted text that
-        ' is written to the file.
         Form1.XMLSet.<doc>.<Mail>.<Username>.Value = Form1.MailUser
         Form1.XMLSet.<doc>.<Mail>.<Pass>.Value = Form1.MailPass
         Form1.XMLSet.<doc>.<Mail>.<Host>.Value = Form1.MailHost
         Form1.XMLSet.<doc>.<Mail>.<Port>.Value = Form1.MailPort
-        ' Recipient, subject and body are stored as plain text, unlike the credentials above.
         Form1.XMLSet.<doc>.<Mail>.<Empfänger>.Value = tbMailEmpf.Text
         Form1.XMLSet.<doc>.<Mail>.<Betreff>.Value = tbMailBetreff.Text
         Form1.XMLSet.<doc>.<Mail>.<Text>.Value = tbMailText.Text
-        ' The Boolean is written as the text "True" or "False".
         Form1.XMLSet.<doc>.<Mail>.<HTML>.Value = cbHTML.Checked
         Form1.XMLSet.<doc>.<Mail>.<SSL>.Value = cbSSL.Checked
 
@@ -71,25 +59,17 @@ Partial Public Class frmSettings
         Form1.XMLSet.<doc>.<PushOver>.<Enabled>.Value = cbPushOver.Checked
 
         Form1.XMLSet.<doc>.<Programm>.<AutoUpdate>.Value = cbAutoUpdate.Checked
-        ' This is written after the shortcut step, so the next save compares against the state
-        ' just applied.
         Form1.XMLSet.<doc>.<Programm>.<AutoStart>.Value = cbAutoStart.Checked
-        ' The device count comes from Form1, not from a control on this form.
         Form1.XMLSet.<doc>.<Programm>.<Devices>.Value = Form1.Devices
         Form1.XMLSet.<doc>.<Programm>.<KdNr>.Value = tbKdNr.Text
         Form1.XMLSet.<doc>.<Programm>.<Proxy>.Value = cbProxy.Checked
-        ' Proxy IP and port are stored as plain text, unlike the mail port.
         Form1.XMLSet.<doc>.<Programm>.<IP>.Value = tbIp.Text
         Form1.XMLSet.<doc>.<Programm>.<Port>.Value = tbPort.Text
 
         Form1.XMLSet.<doc>.<Alarm>.<Spannung>.Value = cbAlarme.Checked
 
-        ' Each setter changes only the first matching element, and a missing element is skipped
-        ' without error. XElement.Value does not accept Nothing, so a channel without a selected
-        ' serial number keeps its stored one.
         Form1.XMLSet.<doc>.<Channel1>.<Seriennummer>.Value = If(ComSerCh1.SelectedItem, Form1.Ch1Ser)
         Form1.XMLSet.<doc>.<Channel1>.<Alias>.Value = tbAliCh1.Text
-        ' The limit is saved exactly as typed, with no number check.
         Form1.XMLSet.<doc>.<Channel1>.<Grenzwert>.Value = tbGwCh1.Text
         Form1.XMLSet.<doc>.<Channel2>.<Seriennummer>.Value = If(ComSerCh2.SelectedItem, Form1.Ch2Ser)
         Form1.XMLSet.<doc>.<Channel2>.<Alias>.Value = tbAliCh2.Text
@@ -149,16 +129,12 @@ Partial Public Class frmSettings
         Form1.XMLSet.<doc>.<Channel20>.<Alias>.Value = tbAliCh20.Text
         Form1.XMLSet.<doc>.<Channel20>.<Grenzwert>.Value = tbGwCh20.Text
 
-        ' This relative path resolves against the current working directory, which may not be the
-        ' program folder used for the shortcut.
         Form1.XMLSet.Save("SetBatterieMonitor.xml")
 
 
         Form1.Write_Log("Einstellungen", "Die Einstellungen wurden geändert, es erfolgt ein Neustart", "")
         MessageBox.Show("Die Anwendung wird nun neugestartet damit alle Einstellungen übernommen werden.", "Neustart erforderlich", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        ' This is set before Restart, so it is already true when Restart closes the open forms.
         Form1.DoExit = True
-        ' The new settings take effect only through this restart.
         Application.Restart()
     End Sub
 

@@ -3,15 +3,8 @@ Imports System.ComponentModel
 Partial Public Class frmSettings
     Inherits MetroSuite.MetroForm
 
-    ''' <summary>
-    ''' Encrypts the mail and push credentials into Form1 first, then copies every setting into
-    ''' Form1.XMLSet and saves it. The XML steps read those Form1 fields, so the encryption must
-    ''' come first.
-    ''' </summary>
     Private Sub frmSettings_Closing(sender As Object, e As CancelEventArgs)
         Dim _ccrypt As New cCrypt
-        ' One cCrypt instance serves all six values, so each EncryptedString is read right after
-        ' its own Encrypt call, before the next call reuses the instance.
         _ccrypt.Encrypt(256, tbMailUser.Text, "ENCRYPTION_KEY_PLACEHOLDER")
         Form1.MailUser = _ccrypt.EncryptedString
         _ccrypt.Encrypt(256, tbMailPass.Text, "ENCRYPTION_KEY_PLACEHOLDER")
@@ -26,26 +19,19 @@ Partial Public Class frmSettings
         _ccrypt.Encrypt(256, tbPushOverApplication.Text, "ENCRYPTION_KEY_PLACEHOLDER")
         Form1.PushOverApplication = _ccrypt.EncryptedString
 
-        ' Each Value assignment sets only the first matching element, and does nothing if that
-        ' element is absent from the loaded document, so every element must already exist in
-        ' XMLSet to be saved.
         Form1.XMLSet.<doc>.<Mail>.<Username>.Value = Form1.MailUser
         Form1.XMLSet.<doc>.<Mail>.<Pass>.Value = Form1.MailPass
         Form1.XMLSet.<doc>.<Mail>.<Host>.Value = Form1.MailHost
         Form1.XMLSet.<doc>.<Mail>.<Port>.Value = Form1.MailPort
-        ' Recipient, subject and body are stored as typed. Only the fields above are encrypted.
         Form1.XMLSet.<doc>.<Mail>.<Empfänger>.Value = tbMailEmpf.Text
         Form1.XMLSet.<doc>.<Mail>.<Betreff>.Value = tbMailBetreff.Text
         Form1.XMLSet.<doc>.<Mail>.<Text>.Value = tbMailText.Text
-        ' CStr on a Boolean writes "True" or "False", and that text is what gets read back.
         Form1.XMLSet.<doc>.<Mail>.<HTML>.Value = CStr(cbHTML.Checked)
         Form1.XMLSet.<doc>.<Mail>.<SSL>.Value = CStr(cbSSL.Checked)
         Form1.XMLSet.<doc>.<PushOver>.<User>.Value = Form1.PushOverUser
         Form1.XMLSet.<doc>.<PushOver>.<Application>.Value = Form1.PushOverApplication
         Form1.XMLSet.<doc>.<PushOver>.<Enabled>.Value = CStr(cbPushOver.Checked)
 
-        ' Program, alarm and channel values come from Form1 fields, not this form's controls, so
-        ' they must already be current when the window closes.
         Form1.XMLSet.<doc>.<Programm>.<AutoUpdate>.Value = Form1.AutoUpdate
         Form1.XMLSet.<doc>.<Programm>.<AutoStart>.Value = Form1.AutoStart
         Form1.XMLSet.<doc>.<Programm>.<Devices>.Value = Form1.Devices
@@ -56,7 +42,6 @@ Partial Public Class frmSettings
 
         Form1.XMLSet.<doc>.<Alarm>.<Spannung>.Value = Form1.AlarmSpg
 
-        ' Channel1 to Channel20 each hold the same three children.
         Form1.XMLSet.<doc>.<Channel1>.<Seriennummer>.Value = Form1.Ch1Ser
         Form1.XMLSet.<doc>.<Channel1>.<Alias>.Value = Form1.Ch1Alias
         Form1.XMLSet.<doc>.<Channel1>.<Grenzwert>.Value = Form1.Ch1Grenzwert
@@ -137,9 +122,6 @@ Partial Public Class frmSettings
         Form1.XMLSet.<doc>.<Channel20>.<Alias>.Value = Form1.Ch20Alias
         Form1.XMLSet.<doc>.<Channel20>.<Grenzwert>.Value = Form1.Ch20Grenzwert
 
-        ' The relative path resolves against the process's current working directory, not the
-        ' program folder. Save overwrites the file with the whole in-memory document, including
-        ' values other forms placed in XMLSet.
         Form1.XMLSet.Save("SetBatterieMonitor.xml")
     End Sub
 End Class
